@@ -1,0 +1,147 @@
+''' <summary>
+''' Print window for previewing, page setup, printing or closing, by button or F1–F4. Escape also
+''' closes it through CancelButton.
+''' </summary>
+Public Class frmPrint
+    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+    Private DimensioniTesto As System.Drawing.SizeF
+    Private Characters_Fitted As Integer
+    Private Line_Filled As Integer
+    Private AreaDisponibile As RectangleF
+
+    Private y, i As Integer
+    Private SaveI, FaseStampa, CntPage As Integer
+    Private CustomFormat As StringFormat
+
+    Private Sub frmPrint_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        Me.Icon = My.Resources.VALNOTRA
+        ' Replaces the designer's Italian captions with the user's language. The F-key suffixes
+        ' must match the KeyDown mapping.
+        AggiornaTestiStampa()
+
+    End Sub
+
+    Private Sub frmPrint_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+        ' --------------------------------------------------------------------------
+        ' Premendo la Key parte la Stampa del Documento
+        ' --------------------------------------------------------------------------
+        Select Case e.KeyCode
+            ' KeyPreview is on, so these keys reach the form even while a button has focus.
+            Case Is = Keys.F1 ' Anteprima
+                btnAnteprima_Click(sender, e)
+            Case Is = Keys.F2 ' Stampa
+                btnStampa_Click(sender, e)
+            Case Is = Keys.F3 ' Pagina
+                btnPageSetup_Click(sender, e)
+            Case Is = Keys.F4 ' Chiudi
+                btnEsci_Click(sender, e)
+
+        End Select
+
+    End Sub
+
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        'Add any initialization after the InitializeComponent() call.
+        AddHandler PrintDocument.PrintPage, AddressOf PrintDocument_PrintPage
+
+    End Sub
+    Private Sub AggiornaTestiStampa()
+        ' --------------------------------------------------------------------------
+        ' Aggiorna la Lingua dei Testi per la Stampa
+        ' --------------------------------------------------------------------------
+        Me.Text = ResourcesLang(123) ' Stampa
+        lblTitolo.Text = ResourcesLang(123) ' Stampa
+
+        btnAnteprima.Text = ResourcesLang(122) & " [ F1 ]" ' Anteprima di Stampa
+        btnStampa.Text = ResourcesLang(123) & " [ F2 ]" ' Stampa
+        btnPageSetup.Text = ResourcesLang(124) & " [ F3 ]" ' Impostazioni Pagina
+        btnEsci.Text = ResourcesLang(15) & " [ F4 ]" ' Esci
+
+        lblAttendere.Text = ResourcesLang(49) ' Attendere Prego
+
+    End Sub
+
+    Private Sub btnAnteprima_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnteprima.Click
+        ' --------------------------------------------------------------------------
+        ' Stampa Anteprima
+        ' --------------------------------------------------------------------------
+        Try
+            ' The page counters are fields that outlive a single run, so they are reset before
+            ' every preview and every print.
+            SaveI = 0
+            CntPage = 1
+            PrintPreviewDialog.Document = PrintDocument
+            PrintPreviewDialog.ShowIcon = False
+            PrintPreviewDialog.ClientSize = New System.Drawing.Size(400, 400)
+            PrintPreviewDialog.DesktopLocation = New System.Drawing.Point(10, 10)
+
+            PrintPreviewDialog.ShowDialog()
+
+        Catch ex As Exception
+            ' Preview errors, such as a missing printer, are shown in a message instead of being
+            ' thrown.
+            MessageBox.Show(ex.Message, ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+
+    Private Sub btnPageSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPageSetup.Click
+        ' --------------------------------------------------------------------------
+        ' Imspostazioni Pagina Stampa
+        ' --------------------------------------------------------------------------
+        Try
+
+            PageSetupDialog.PageSettings = New Printing.PageSettings
+            PageSetupDialog.PrinterSettings = New Printing.PrinterSettings
+            ' Assigning the document makes the dialog edit the document's own page and printer
+            ' settings, so the user's choices carry into later previews and prints.
+            PageSetupDialog.Document = PrintDocument
+            PageSetupDialog.ShowDialog()
+
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+
+    End Sub
+
+    Private Sub btnEsci_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEsci.Click
+        ' --------------------------------------------------------------------------
+        ' Chiudi
+        ' --------------------------------------------------------------------------
+        Me.Close()
+
+    End Sub
+
+    Private Sub btnStampa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStampa.Click
+        ' --------------------------------------------------------------------------
+        ' Stampa Documenti Pronti per la Stampa
+        ' --------------------------------------------------------------------------
+        Try
+
+            PrintDialog.Document = PrintDocument
+            If PrintDialog.ShowDialog() = DialogResult.OK Then
+
+                PrintDialog.Document.DocumentName = "Print"
+                SaveI = 0
+                CntPage = 1
+                ' Print runs the whole page loop before returning, so the message below appears
+                ' once the job is spooled, not when the paper comes out.
+                PrintDialog.Document.Print()
+
+                MessageBox.Show(ResourcesLang(125), ResourcesLang(123), MessageBoxButtons.OK, MessageBoxIcon.Information)
+
+            End If
+
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+
+    End Sub
+
+End Class
