@@ -664,6 +664,19 @@ Module Funzioni_Programma
         Catch ex As Exception
         End Try
     End Sub
+    Public Sub ConnessioneRemota()
+        ServerAddress = My.Settings.IP_Addr_0 & "." & My.Settings.IP_Addr_1 & "." & My.Settings.IP_Addr_2 & "." & My.Settings.IP_Addr_3
+        PortNumber = CInt(My.Settings.IP_Port)
+        ClientSocket = New Net.Sockets.TcpClient
+        ClientSocket.Connect(ServerAddress, PortNumber)
+        ServerStream = ClientSocket.GetStream()
+    End Sub
+    Public Sub Disconnetti()
+        If ServerStream IsNot Nothing Then ServerStream.Close()
+        If ClientSocket IsNot Nothing Then ClientSocket.Close()
+        ServerStream = Nothing
+        ClientSocket = Nothing
+    End Sub
     Public Sub UploadFileFTP()
         Dim SaveIdUtenza As Integer = Id_Utenza
         frmWait.lblMessaggio.Text = String.Empty

@@ -52,6 +52,37 @@ Public Class frmPrint
         AddHandler PrintDocument.PrintPage, AddressOf PrintDocument_PrintPage
 
     End Sub
+
+    Private Sub PrintDocument_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+        ' --------------------------------------------------------------------------
+        ' Stampa il logo e il testo della contabilità, pagina dopo pagina
+        ' --------------------------------------------------------------------------
+        Dim Testo As String = frmContabilita.rtbContabilita.Text
+        Dim Carattere As New Font(FontFamily.GenericMonospace, 7)
+        y = e.MarginBounds.Top
+        ' FaseStampa 0: the logo still has to be printed, at the top of the first page.
+        If FaseStampa = 0 AndAlso frmContabilita.PicLogo.Image IsNot Nothing Then
+            Dim Logo As Image = frmContabilita.PicLogo.Image
+            Dim Scala As Single = Math.Min(1.0F, Math.Min(e.MarginBounds.Width / Logo.Width, (e.MarginBounds.Height / 5.0F) / Logo.Height))
+            e.Graphics.DrawImage(Logo, e.MarginBounds.Left, y, Logo.Width * Scala, Logo.Height * Scala)
+            y += CInt(Logo.Height * Scala) + 10
+        End If
+        FaseStampa = 1
+        AreaDisponibile = New RectangleF(e.MarginBounds.Left, y, e.MarginBounds.Width, e.MarginBounds.Bottom - y)
+        CustomFormat = New StringFormat(StringFormatFlags.LineLimit)
+        ' Only whole lines that fit the area are printed; the rest goes on the next page.
+        DimensioniTesto = e.Graphics.MeasureString(Testo.Substring(SaveI), Carattere, AreaDisponibile.Size, CustomFormat, Characters_Fitted, Line_Filled)
+        e.Graphics.DrawString(Testo.Substring(SaveI, Characters_Fitted), Carattere, Brushes.Black, AreaDisponibile, CustomFormat)
+        SaveI += Characters_Fitted
+        CntPage += 1
+        e.HasMorePages = SaveI < Testo.Length AndAlso Characters_Fitted > 0
+        If Not e.HasMorePages Then
+            ' The next preview or print starts again from the first page.
+            SaveI = 0
+            CntPage = 1
+            FaseStampa = 0
+        End If
+    End Sub
     Private Sub AggiornaTestiStampa()
         ' --------------------------------------------------------------------------
         ' Aggiorna la Lingua dei Testi per la Stampa
