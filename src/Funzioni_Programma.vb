@@ -3,8 +3,6 @@ Imports System.IO.Ports
 Imports System.Text
 
 Module Funzioni_Programma
-    Public Declare Sub CM_Long_Single Lib "Kernel32" Alias "RtlMoveMemory" (ByRef Destination As Long, ByRef Source As Single, ByVal Length As Integer)
-    Public Declare Sub CM_Long_Double Lib "Kernel32" Alias "RtlMoveMemory" (ByRef Destination As Long, ByRef Source As Double, ByVal Length As Integer)
     Dim NomeFileUtenza As String
     Dim Y_FTP_Days(3, 30) As Double
     Dim Valori(0) As String
@@ -1519,9 +1517,7 @@ Module Funzioni_Programma
         Return BitConverter.ToSingle(Array, 0)
     End Function
     Public Function Single_To_FloatingPoint(ByVal sDec As Single) As String
-        Dim Destination As Long
-        CM_Long_Single(Destination, sDec, 4)
-        Return Hex(Destination)
+        Return Hex(BitConverter.ToInt32(BitConverter.GetBytes(sDec), 0))
     End Function
     Public Function FloatingPoint_To_Double(ByVal ValToConvert As String) As Double
         If ValToConvert Is Nothing Then Return 0
@@ -1534,8 +1530,6 @@ Module Funzioni_Programma
         Return BitConverter.ToDouble(Array, 0)
     End Function
     Public Function Double_To_FloatingPoint(ByVal sDec As Double) As String
-        Dim Destination As Long
-        CM_Long_Double(Destination, sDec, 8)
-        Return Hex(Destination)
+        Return Hex(BitConverter.DoubleToInt64Bits(sDec))
     End Function
 End Module

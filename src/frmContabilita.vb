@@ -52,11 +52,11 @@ Public Class frmContabilita
         Try
             ' On failure the setting is reset to the logo under WorkDirectory and saved, and the
             ' second load has no handler of its own.
-            PicLogo.Image = Image.FromFile(My.Settings.DirLogo)
+            PicLogo.Image = Image.FromFile(My.Settings.DirLogo.Replace("\"c, IO.Path.DirectorySeparatorChar))
         Catch ex As Exception
             My.Settings.DirLogo = WorkDirectory & "\Logo\Kernel.png"
             My.Settings.Save()
-            PicLogo.Image = Image.FromFile(My.Settings.DirLogo)
+            PicLogo.Image = Image.FromFile(My.Settings.DirLogo.Replace("\"c, IO.Path.DirectorySeparatorChar))
         End Try
 
         Try

@@ -86,11 +86,11 @@ Public Class frmOpzioni
         ' every handler.
         Call SetupEventHandlers()
         Try
-            PicLogo.Image = Image.FromFile(My.Settings.DirLogo)                                                         ' Immagine percorso completo
+            PicLogo.Image = Image.FromFile(My.Settings.DirLogo.Replace("\"c, IO.Path.DirectorySeparatorChar))                                                         ' Immagine percorso completo
         Catch ex As Exception
             My.Settings.DirLogo = WorkDirectory & "\Logo" & "\" & "Kernel.png"
             My.Settings.Save()
-            PicLogo.Image = Image.FromFile(My.Settings.DirLogo)                                                         ' Immagine percorso completo
+            PicLogo.Image = Image.FromFile(My.Settings.DirLogo.Replace("\"c, IO.Path.DirectorySeparatorChar))                                                         ' Immagine percorso completo
         End Try
         Call CambiaVisualizzazione()                                                                                    ' Cambia visualizzazione
         FlgOnLoad = False
@@ -344,7 +344,7 @@ Public Class frmOpzioni
         If Sorgente <> Destinazione Then IO.File.Copy(Sorgente, Destinazione, True)                                                     ' Copia del file scelto all'interno della directory di lavoro
         My.Settings.DirLogo = Destinazione
         My.Settings.Save()
-        PicLogo.Image = Image.FromFile(My.Settings.DirLogo)                                                                             ' Immagine percorso completo
+        PicLogo.Image = Image.FromFile(My.Settings.DirLogo.Replace("\"c, IO.Path.DirectorySeparatorChar))                                                                             ' Immagine percorso completo
     End Sub
 
     Function RichiestaNomeFileBmpArchivio() As String

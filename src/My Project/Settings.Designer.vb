@@ -12,6 +12,17 @@ Namespace My
             End Get
         End Property
 
+        ''' <summary>
+        ''' Sets every value again before saving: Mono's settings provider writes a value still at
+        ''' its default as empty, and reads it back as an empty text.
+        ''' </summary>
+        Public Overrides Sub Save()
+            For Each p As Global.System.Configuration.SettingsProperty In Me.Properties
+                Me(p.Name) = Me(p.Name)
+            Next
+            MyBase.Save()
+        End Sub
+
         <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("0")> _
         Public Property LinguaPC() As Integer
             Get

@@ -38,7 +38,9 @@ Friend NotInheritable Class Dialogs
                 Answer(f)
                 If f.DialogResult = DialogResult.None Then f.DialogResult = If(MessageOf(f).Contains("?"), DialogResult.Yes, DialogResult.OK)
             Else
-                Answer(f)
+                ' Run outside the tick, so that the timer answers the windows this one opens.
+                Dim form As Form = f
+                f.BeginInvoke(New MethodInvoker(Sub() Answer(form)))
             End If
         Next
     End Sub

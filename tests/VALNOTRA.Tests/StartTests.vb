@@ -3,24 +3,12 @@
 ''' <summary>The start: splash, login and main window, as the program itself runs them.</summary>
 Public Class StartTests
 
-    Private Shared Function Start(ByVal profilo As Integer) As MDIMain
-        Using New Dialogs(Sub(f)
-                              If TypeOf f Is frmPassword Then
-                                  CType(f, frmPassword).cmbProfilo.SelectedIndex = profilo
-                                  CType(f, frmPassword).btnOK.PerformClick()
-                              End If
-                          End Sub)
-            Global.VALNOTRA.My.MyProject.Forms.frmSplashScreen.Show()
-        End Using
-        Return Global.VALNOTRA.My.MyProject.Forms.MDIMain
-    End Function
-
     <Fact>
     Public Sub AdministratorGetsEveryButtonAndTheTreeOfThePlant()
         Dim main As MDIMain = Start(0)
         Try
             Assert.True(main.Visible)
-            Assert.False(Global.VALNOTRA.My.MyProject.Forms.frmSplashScreen.Visible)
+            Assert.False(Forms.frmSplashScreen.Visible)
             Assert.Equal("Contatore CEMC04 Id.001", main.TreeViewImpianto.Nodes(0).Text)
             Assert.Equal(4, main.TreeViewImpianto.Nodes(0).Nodes.Count)
             Assert.Equal("Utenza n.001 : Nessun cliente", main.TreeViewImpianto.Nodes(0).Nodes(0).Text)
