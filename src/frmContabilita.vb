@@ -159,7 +159,7 @@ Public Class frmContabilita
         lblMese.Text = ResourcesLang(150)
 
         ' The number is padded to three digits, so 7 becomes "007".
-        LblUtenza = ResourcesLang(112) & " n." & Id_Utenza.ToString.PadLeft(3, "0"c)
+        LblUtenza = ResourcesLang(112) & " n." & (Id_Utenza + 1).ToString.PadLeft(3, "0"c)
 
         ' Cliente_Utenza holds a 1-based position in RubricaClienti, hence the - 1, and 0 means no
         ' customer.

@@ -58,7 +58,10 @@ Public Class frmPrint
         ' Stampa il logo e il testo della contabilità, pagina dopo pagina
         ' --------------------------------------------------------------------------
         Dim Testo As String = frmContabilita.rtbContabilita.Text
-        Dim Carattere As New Font(FontFamily.GenericMonospace, 7)
+        Dim Carattere As New Font(FontFamily.GenericMonospace, 10)
+        ' The font shrinks until the longest line of the bill fits the width of the page.
+        Dim Larghezza As Single = Testo.Split(vbLf(0)).Max(Function(Riga) e.Graphics.MeasureString(Riga, Carattere).Width)
+        If Larghezza > e.MarginBounds.Width Then Carattere = New Font(FontFamily.GenericMonospace, 10 * e.MarginBounds.Width / Larghezza)
         y = e.MarginBounds.Top
         ' FaseStampa 0: the logo still has to be printed, at the top of the first page.
         If FaseStampa = 0 AndAlso frmContabilita.PicLogo.Image IsNot Nothing Then
@@ -108,6 +111,9 @@ Public Class frmPrint
             ' every preview and every print.
             SaveI = 0
             CntPage = 1
+            ' Mono's preview keeps a print controller it finds and never restores its own: without
+            ' one it previews, with the one a print left it would print.
+            PrintDocument.PrintController = Nothing
             PrintPreviewDialog.Document = PrintDocument
             PrintPreviewDialog.ShowIcon = False
             PrintPreviewDialog.ClientSize = New System.Drawing.Size(400, 400)
@@ -155,6 +161,8 @@ Public Class frmPrint
         ' --------------------------------------------------------------------------
         Try
 
+            ' A preview may have left its own controller on the document (see btnAnteprima_Click).
+            PrintDocument.PrintController = New Printing.StandardPrintController
             PrintDialog.Document = PrintDocument
             If PrintDialog.ShowDialog() = DialogResult.OK Then
 

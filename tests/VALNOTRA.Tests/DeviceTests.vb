@@ -16,9 +16,9 @@ Public Class DeviceTests
     <Fact>
     Public Sub DownloadWritesTheArchiveAndEraseEmptiesTheDevice()
         Using New DeviceStandIn()
+            If Directory.Exists(ArchivePath()) Then Directory.Delete(ArchivePath(), True)
             Dim main As MDIMain = Start(0)
             Try
-                If Directory.Exists(ArchivePath("Totals")) Then Directory.Delete(ArchivePath("Totals"), True)
                 Download(main, False)
                 Dim totals As String() = File.ReadAllLines(ArchivePath("Totals", "2026", "11_29.csv"))
                 Assert.Equal(24, totals.Length)

@@ -29,19 +29,36 @@ Friend NotInheritable Class Dialogs
         Return CStr(field.GetValue(f))
     End Function
 
-    Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If Not f.Visible OrElse Not f.Modal OrElse Answered.Contains(f) Then Continue For
-            Answered.Add(f)
-            If IsMessageBox(f) Then
-                Messages.Add(f.Text & " | " & MessageOf(f))
-                Answer(f)
-                If f.DialogResult = DialogResult.None Then f.DialogResult = If(MessageOf(f).Contains("?"), DialogResult.Yes, DialogResult.OK)
-            Else
-                ' Run outside the tick, so that the timer answers the windows this one opens.
-                Dim form As Form = f
-                f.BeginInvoke(New MethodInvoker(Sub() Answer(form)))
+    ''' <summary>Clicks the button of a window (such as a print dialog) that shows the text.</summary>
+    Public Shared Function Click(ByVal parent As Control, ByVal text As String) As Boolean
+        For Each c As Control In parent.Controls
+            If TypeOf c Is Button AndAlso c.Text = text Then
+                CType(c, Button).PerformClick()
+                Return True
             End If
+            If Click(c, text) Then Return True
+        Next
+        Return False
+    End Function
+
+    Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
+        ' A window shown again (the same dialog opened twice) is answered again.
+        Answered.RemoveWhere(Function(f) Not f.Visible)
+        Dim waiting As List(Of Form) = Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible AndAlso f.Modal AndAlso Not Answered.Contains(f)).ToList()
+        ' Message boxes first: one shown while a window loads must be answered before the window is.
+        Dim boxes As List(Of Form) = waiting.Where(AddressOf IsMessageBox).ToList()
+        For Each f As Form In boxes
+            Answered.Add(f)
+            Messages.Add(f.Text & " | " & MessageOf(f))
+            Answer(f)
+            If f.DialogResult = DialogResult.None Then f.DialogResult = If(MessageOf(f).Contains("?"), DialogResult.Yes, DialogResult.OK)
+        Next
+        If boxes.Count > 0 Then Return
+        For Each f As Form In waiting
+            Answered.Add(f)
+            ' Run outside the tick, so that the timer answers the windows this one opens.
+            Dim form As Form = f
+            f.BeginInvoke(New MethodInvoker(Sub() Answer(form)))
         Next
     End Sub
 

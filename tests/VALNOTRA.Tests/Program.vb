@@ -31,8 +31,39 @@ Friend Module Program
     End Function
 
     Public Function ArchivePath(ByVal ParamArray parts As String()) As String
-        Return IO.Path.Combine({WorkDirectory, "Archive"}.Concat(parts).ToArray())
+        Return IO.Path.Combine({Application.StartupPath, "Archive"}.Concat(parts).ToArray())
     End Function
+
+    Public Function Hex16(ByVal value As Double) As String
+        Return BitConverter.DoubleToInt64Bits(value).ToString("X16")
+    End Function
+
+    ''' <summary>Adds a day to an utenza's month file, in the layout a download writes.</summary>
+    Public Sub WriteDay(ByVal utenza As Integer, ByVal day As Date, ByVal ParamArray bands As Double())
+        Dim file As String = ArchivePath("Utenza_" & utenza.ToString("000"), day.ToString("yyyy_MM") & ".csv")
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(file))
+        IO.File.AppendAllText(file, day.ToString("dd / MM / yyyy") & ";" & String.Join(";", bands.Select(AddressOf Hex16)) & ";" & vbCrLf)
+    End Sub
+
+    ''' <summary>A plant Totals file of a day: 24 hourly values.</summary>
+    Public Sub WriteTotals(ByVal day As Date, ByVal hourly As Double)
+        Dim file As String = ArchivePath("Totals", day.Year.ToString(), day.ToString("MM_dd") & ".csv")
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(file))
+        IO.File.WriteAllLines(file, Enumerable.Repeat(Hex16(hourly), 24))
+    End Sub
+
+    ''' <summary>Two utenze, over the end of October 2026, with 3 November missing.</summary>
+    Public Sub WriteArchive()
+        If IO.Directory.Exists(ArchivePath()) Then IO.Directory.Delete(ArchivePath(), True)
+        WriteDay(0, #10/31/2026#, 10, 20, 30, 40)
+        WriteDay(0, #11/1/2026#, 11, 22, 33, 44)
+        WriteDay(0, #11/2/2026#, 13, 24, 36, 48)
+        WriteDay(0, #11/4/2026#, 20, 30, 40, 50)
+        WriteDay(1, #11/1/2026#, 100, 100, 100, 100)
+        WriteDay(1, #11/2/2026#, 105, 101, 102, 103)
+        WriteTotals(#11/1/2026#, 0.5)
+        WriteTotals(#11/2/2026#, 1.0)
+    End Sub
 
 End Module
 
