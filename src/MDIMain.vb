@@ -432,8 +432,11 @@ Public Class MDIMain
     End Sub
 
     Private Sub btnLogOut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLogOut.Click
+        FlgOK = False
         frmSplashScreen.Show()
-        Me.Close()
+        ' Mono raises the splash's Shown inside Show, so the login is already done: this window
+        ' stays and loads again for the new profile.
+        If FlgOK Then MDIMain_Load(sender, e) Else Me.Close()
     End Sub
 
     Private Sub Info_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnInfo.Click

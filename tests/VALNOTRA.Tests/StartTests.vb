@@ -40,4 +40,27 @@ Public Class StartTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub LogOutReturnsToTheLoginAndToTheWindowOfTheNewProfile()
+        Dim main As MDIMain = Start(1)
+        Try
+            Using New Dialogs(Sub(f)
+                                  If TypeOf f Is frmPassword Then
+                                      CType(f, frmPassword).cmbProfilo.SelectedIndex = 0
+                                      CType(f, frmPassword).btnOK.PerformClick()
+                                  End If
+                              End Sub)
+                main.btnLogOut.PerformClick()
+            End Using
+            main = Forms.MDIMain
+            Assert.True(main.Visible)
+            Assert.Equal(0, Admin_User)
+            Assert.True(main.btnCostiCredito.Visible)
+            Assert.Equal(1244, main.Width)
+            Assert.False(Forms.frmSplashScreen.Visible)
+        Finally
+            main.Close()
+        End Try
+    End Sub
+
 End Class
