@@ -4,7 +4,7 @@
 # "PDF" (the PDF lands in the user's ~/PDF). Does nothing for what is already there.
 set -euo pipefail
 need=""
-for p in mono-complete xvfb xauth locales cups printer-driver-cups-pdf; do
+for p in mono-complete xvfb xauth locales cups printer-driver-cups-pdf python3-pyftpdlib; do
   dpkg -s "$p" >/dev/null 2>&1 || need="$need $p"
 done
 if [ -n "$need" ]; then

@@ -334,7 +334,7 @@ Public Class frmOpzioni
         ' An empty name means the dialog was cancelled or the file was missing, and nothing
         ' changes.
         If Sorgente = String.Empty Then Exit Sub
-        Dim Directory As String = IO.Path.GetDirectoryName(My.Settings.DirLogo)                                                         ' Definisco la directory di lavoro
+        Dim Directory As String = IO.Path.GetDirectoryName(My.Settings.DirLogo.Replace("\"c, IO.Path.DirectorySeparatorChar))                                                         ' Definisco la directory di lavoro
         ' The chosen image goes into the folder of the current logo. Example: DirLogo
         ' C:\W\Logo\Kernel.png and a pick of D:\img\a.png give C:\W\Logo\a.png.
         Dim Destinazione As String = Directory & "\" & IO.Path.GetFileName(Sorgente)                                                    ' Definizione del file da copiare nella directory di lavoro
@@ -350,7 +350,7 @@ Public Class frmOpzioni
     Function RichiestaNomeFileBmpArchivio() As String
         Dim OpenFileDialog1 As New OpenFileDialog
         OpenFileDialog1.Title = ResourcesLang(134)
-        OpenFileDialog1.InitialDirectory = IO.Path.GetDirectoryName(My.Settings.DirLogo)
+        OpenFileDialog1.InitialDirectory = IO.Path.GetDirectoryName(My.Settings.DirLogo.Replace("\"c, IO.Path.DirectorySeparatorChar))
         OpenFileDialog1.Filter = "File BMP (*.bmp)|*.bmp|File JGP (*.jpg)|*.jpg|File PNG (*.png)|*.png|" & ResourcesLang(138) & " (*.bmp; *.jpg; *.png)|*.bmp; *.jpg; *.png"
         ' FilterIndex counts from 1, so 4 selects the combined BMP, JPG and PNG filter.
         OpenFileDialog1.FilterIndex = 4

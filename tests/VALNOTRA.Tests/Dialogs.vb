@@ -41,6 +41,12 @@ Friend NotInheritable Class Dialogs
         Return False
     End Function
 
+    ''' <summary>Answers a file dialog with a path: types it as the file name and confirms.</summary>
+    Public Shared Sub ChooseFile(ByVal f As Form, ByVal path As String)
+        f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle <> ComboBoxStyle.DropDownList).Text = path
+        If Not Click(f, "Save") Then Click(f, "Open")
+    End Sub
+
     Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
         ' A window shown again (the same dialog opened twice) is answered again.
         Answered.RemoveWhere(Function(f) Not f.Visible)
@@ -56,6 +62,8 @@ Friend NotInheritable Class Dialogs
         If boxes.Count > 0 Then Return
         For Each f As Form In waiting
             Answered.Add(f)
+            ' The same window shown again at once, before a tick sees it hidden, is answered again.
+            AddHandler f.VisibleChanged, Sub(o, a) If Not CType(o, Form).Visible Then Answered.Remove(CType(o, Form))
             ' Run outside the tick, so that the timer answers the windows this one opens.
             Dim form As Form = f
             f.BeginInvoke(New MethodInvoker(Sub() Answer(form)))
