@@ -44,6 +44,11 @@ Friend NotInheritable Class Dialogs
     ''' <summary>Answers a file dialog with a path: types it as the file name and confirms.</summary>
     Public Shared Sub ChooseFile(ByVal f As Form, ByVal path As String)
         f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle <> ComboBoxStyle.DropDownList).Text = path
+        ' Mono's file list makes its thumbnails on a thread that a click at once would deadlock with.
+        Dim settle As Date = Now.AddSeconds(1)
+        While Now < settle
+            Application.DoEvents()
+        End While
         If Not Click(f, "Save") Then Click(f, "Open")
     End Sub
 

@@ -167,6 +167,7 @@ Public Class PlantTests
     <Fact>
     Public Sub TheAddressBookFileKeepsContactsCustomerLinksAndFtpPaths()
         WorkDirectory = Application.StartupPath
+        Dim week As String = FTPWeek_Utenza(3), month As String = FTPMonth_Utenza(399)
         RubricaClienti = New List(Of StrutturaContatto) From {
             New StrutturaContatto With {.Nome = "Anna", .Cognome = "Bianchi", .Email = "a=b@example.com"},
             New StrutturaContatto With {.Nome = "Luigi", .Citta = "Torino"}}
@@ -186,6 +187,8 @@ Public Class PlantTests
         Assert.Equal("/web/w3", FTPWeek_Utenza(3))
         Assert.Equal("/web/m399", FTPMonth_Utenza(399))
         Cliente_Utenza(3) = 0
+        FTPWeek_Utenza(3) = week
+        FTPMonth_Utenza(399) = month
         SalvaRubrica()
     End Sub
 

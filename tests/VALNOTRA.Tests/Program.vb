@@ -73,6 +73,7 @@ Friend NotInheritable Class DeviceStandIn
 
     Public ReadOnly Port As Integer
     Private ReadOnly Device As Process
+    Private ReadOnly SavedPort As String = Settings.IP_Port
 
     Public Sub New(Optional ByVal plant As String = "plant.txt")
         Dim free As New TcpListener(IPAddress.Loopback, 0)
@@ -90,6 +91,7 @@ Friend NotInheritable Class DeviceStandIn
         If Not Device.HasExited Then Device.Kill()
         Device.WaitForExit()
         Settings.Ser_Rem = True
+        Settings.IP_Port = SavedPort
         Settings.Save()
     End Sub
 End Class
