@@ -1,10 +1,11 @@
 #!/usr/bin/env bash
 # Installs the Debian packages VALNOTRA needs to build, run and be tested under Mono, the
-# it_IT.UTF-8 locale it runs in, and the printer it prints to: CUPS with the cups-pdf printer
-# "PDF" (the PDF lands in the user's ~/PDF). Does nothing for what is already there.
+# it_IT.UTF-8 locale it runs in, the printer it prints to (CUPS with the cups-pdf printer "PDF";
+# the PDF lands in the user's ~/PDF) and the serial port stand-in's library. Does nothing for what
+# is already there.
 set -euo pipefail
 need=""
-for p in mono-complete xvfb xauth locales cups printer-driver-cups-pdf python3-pyftpdlib; do
+for p in mono-complete xvfb xauth locales cups printer-driver-cups-pdf python3-pyftpdlib socat gcc; do
   dpkg -s "$p" >/dev/null 2>&1 || need="$need $p"
 done
 if [ -n "$need" ]; then
@@ -23,3 +24,6 @@ if ! lpstat -p PDF >/dev/null 2>&1; then
   lpadmin -p PDF -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd -E 2>/dev/null
   lpadmin -d PDF
 fi
+mkdir -p stubs/SerialPort/bin
+[ stubs/SerialPort/bin/libptyioctl.so -nt stubs/SerialPort/ptyioctl.c ] ||
+  gcc -shared -fPIC -O2 -o stubs/SerialPort/bin/libptyioctl.so stubs/SerialPort/ptyioctl.c -ldl

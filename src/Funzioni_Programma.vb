@@ -605,7 +605,8 @@ Module Funzioni_Programma
         Try
             ComRS232.Encoding = System.Text.Encoding.Default
             Do
-                ReadData &= ComRS232.ReadExisting()
+                ' Mono's ReadExisting waits out ReadTimeout, and then throws, when no byte is there.
+                If ComRS232.BytesToRead > 0 Then ReadData &= ComRS232.ReadExisting()
                 If FlgAnnulla Then Throw New ApplicationException(ResourcesLang(107))
             Loop Until (((Now.Ticks - DurataAttesa) >= (TimeOutAttesa * 10000)) OrElse ReadData.Contains(CheckRisp))
         Catch ex As Exception

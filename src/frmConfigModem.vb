@@ -224,7 +224,7 @@ Public Class frmConfigModem
                         ' or more.
                         System.Threading.Thread.Sleep(1)
                         ComRS232.Write(bytes, 0, 1)
-                        Risposta += ComRS232.ReadExisting
+                        If ComRS232.BytesToRead > 0 Then Risposta += ComRS232.ReadExisting
                     Loop
 
                     StreamReader.Close()

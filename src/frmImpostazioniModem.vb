@@ -66,8 +66,8 @@ Public Class frmImpostazioniModem
 					' command.
 					ComRS232.DiscardInBuffer()
 
-					Dim index As Integer = OpenFile.FileName.LastIndexOf("\")
-					' Only the part after the last backslash is sent as the script name, followed
+					Dim index As Integer = OpenFile.FileName.LastIndexOf(IO.Path.DirectorySeparatorChar)
+					' Only the part after the last folder separator is sent as the script name, followed
 					' by the byte size and a closing CR.
 					Comando = "AT#WSCRIPT=" & Chr(34) & OpenFile.FileName.Substring(index + 1) & Chr(34) & "," & DimFile.ToString & Chr(13)
 					Q = AttesaRispostaModem(Comando, ">>>", ResourcesLang(71), 20)

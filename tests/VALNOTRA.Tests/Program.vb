@@ -95,3 +95,57 @@ Friend NotInheritable Class DeviceStandIn
         Settings.Save()
     End Sub
 End Class
+
+''' <summary>
+''' The serial port stand-in: COM1 in the program's folder, a pty that socat joins to a TCP port on
+''' this machine, chosen in F10 as the serial link.
+''' </summary>
+Friend NotInheritable Class SerialStandIn
+    Implements IDisposable
+
+    Private ReadOnly Bridge As Process
+    Private ReadOnly Link As String = IO.Path.Combine(Application.StartupPath, "COM1")
+
+    Public Sub New(ByVal port As Integer)
+        Bridge = Process.Start(New ProcessStartInfo("socat", "pty,link=" & Link & ",raw,echo=0,ignoreeof TCP:127.0.0.1:" & port) With {.UseShellExecute = False})
+        For i As Integer = 1 To 50
+            If IO.File.Exists(Link) Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Settings.Ser_Rem = True
+        Settings.PortaComPC = 0
+        Settings.Save()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Not Bridge.HasExited Then Bridge.Kill()
+        Bridge.WaitForExit()
+    End Sub
+End Class
+
+''' <summary>The modem stand-in (stubs/Modem) on a free loopback port, keeping what it receives in Folder.</summary>
+Friend NotInheritable Class ModemStandIn
+    Implements IDisposable
+
+    Public ReadOnly Port As Integer
+    Public ReadOnly Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "modem-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly Modem As Process
+
+    Public Sub New()
+        Dim free As New TcpListener(IPAddress.Loopback, 0)
+        free.Start()
+        Port = CType(free.LocalEndpoint, IPEndPoint).Port
+        free.Stop()
+        Dim ready As New Threading.ManualResetEvent(False)
+        Modem = New Process With {.StartInfo = New ProcessStartInfo("mono", "Modem.exe " & Port & " " & Folder) With {.UseShellExecute = False, .RedirectStandardOutput = True}}
+        AddHandler Modem.OutputDataReceived, Sub(s, e) ready.Set()
+        Modem.Start()
+        Modem.BeginOutputReadLine()
+        ready.WaitOne(10000)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Not Modem.HasExited Then Modem.Kill()
+        Modem.WaitForExit()
+    End Sub
+End Class
