@@ -107,6 +107,7 @@ Friend NotInheritable Class SerialStandIn
     Private ReadOnly Link As String = IO.Path.Combine(Application.StartupPath, "COM1")
 
     Public Sub New(ByVal port As Integer)
+        IO.File.Delete(Link)
         Bridge = Process.Start(New ProcessStartInfo("socat", "pty,link=" & Link & ",raw,echo=0,ignoreeof TCP:127.0.0.1:" & port) With {.UseShellExecute = False})
         For i As Integer = 1 To 50
             If IO.File.Exists(Link) Then Exit For
@@ -120,6 +121,7 @@ Friend NotInheritable Class SerialStandIn
     Public Sub Dispose() Implements IDisposable.Dispose
         If Not Bridge.HasExited Then Bridge.Kill()
         Bridge.WaitForExit()
+        IO.File.Delete(Link)
     End Sub
 End Class
 
