@@ -166,4 +166,39 @@ Public Class DeviceTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub TheCustomerDialogKeepsLinkAndPathsOnOkAndRestoresThemOnAnnulla()
+        Using New DeviceStandIn()
+            Dim main As MDIMain = Start(0)
+            Dim week As String = FTPWeek_Utenza(0)
+            Try
+                RubricaClienti.Clear()
+                RubricaClienti.Add(New StrutturaContatto With {.Nome = "Mario", .Cognome = "Rossi"})
+                Dim confirm As Boolean = False
+                Using New Dialogs(Sub(f)
+                                      Dim c As frmClienteUtenza = TryCast(f, frmClienteUtenza)
+                                      If c Is Nothing Then Return
+                                      c.cmbCliente.SelectedIndex = 1
+                                      c.txtPathFileWeek.Text = "/web/nuovo"
+                                      If confirm Then c.btnOK.PerformClick() Else c.btnAnnulla.PerformClick()
+                                  End Sub)
+                    Dim doubleClick As Reflection.MethodInfo = GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                    doubleClick.Invoke(main.TreeViewImpianto, {EventArgs.Empty})
+                    Assert.Equal(0, Cliente_Utenza(0))
+                    Assert.Equal(week, FTPWeek_Utenza(0))
+                    confirm = True
+                    doubleClick.Invoke(main.TreeViewImpianto, {EventArgs.Empty})
+                End Using
+                Assert.Contains("ClienteUtenza_000=1", File.ReadAllLines(Path.Combine(WorkDirectory, "Rubrica.csv")))
+                Assert.Contains("FTPWeekUtenza_000=/web/nuovo", File.ReadAllLines(Path.Combine(WorkDirectory, "Rubrica.csv")))
+                Assert.StartsWith("Utenza n.001 : Rossi Mario", main.TreeViewImpianto.Nodes(0).Nodes(0).Text)
+            Finally
+                main.Close()
+                Cliente_Utenza(0) = 0
+                FTPWeek_Utenza(0) = week
+                SalvaRubrica()
+            End Try
+        End Using
+    End Sub
+
 End Class

@@ -122,10 +122,7 @@ Public Class OptionsTests
                                  "en/pluginAppObj_13630", "en/pluginAppObj_13735", "en/pluginAppObj_13737", "en/pluginAppObj_13730"}
             Directory.CreateDirectory(Path.Combine(root, "web", If(n.StartsWith("en"), n, "pluginAppObj_" & n)))
         Next
-        Dim free As New TcpListener(IPAddress.Loopback, 0)
-        free.Start()
-        Dim port As Integer = CType(free.LocalEndpoint, IPEndPoint).Port
-        free.Stop()
+        Dim port As Integer = FreePort()
         Dim server As Process = Process.Start(New ProcessStartInfo("/usr/bin/python3", "-m pyftpdlib -i 127.0.0.1 -p " & port & " -w -d " & root) With {.UseShellExecute = False, .RedirectStandardError = True})
         server.BeginErrorReadLine()
         For i As Integer = 1 To 50

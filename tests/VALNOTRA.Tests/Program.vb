@@ -30,6 +30,13 @@ Friend Module Program
         Return Forms.MDIMain
     End Function
 
+    Public Function FreePort() As Integer
+        Dim free As New TcpListener(IPAddress.Loopback, 0)
+        free.Start()
+        FreePort = CType(free.LocalEndpoint, IPEndPoint).Port
+        free.Stop()
+    End Function
+
     Public Function ArchivePath(ByVal ParamArray parts As String()) As String
         Return IO.Path.Combine({Application.StartupPath, "Archive"}.Concat(parts).ToArray())
     End Function
@@ -76,10 +83,7 @@ Friend NotInheritable Class DeviceStandIn
     Private ReadOnly SavedPort As String = Settings.IP_Port
 
     Public Sub New(Optional ByVal plant As String = "plant.txt")
-        Dim free As New TcpListener(IPAddress.Loopback, 0)
-        free.Start()
-        Port = CType(free.LocalEndpoint, IPEndPoint).Port
-        free.Stop()
+        Port = FreePort()
         Device = Process.Start(New ProcessStartInfo("mono", "Device.exe " & Port & " " & plant) With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Device.StandardOutput.ReadLine()
         Settings.Ser_Rem = False
@@ -134,10 +138,7 @@ Friend NotInheritable Class ModemStandIn
     Private ReadOnly Modem As Process
 
     Public Sub New()
-        Dim free As New TcpListener(IPAddress.Loopback, 0)
-        free.Start()
-        Port = CType(free.LocalEndpoint, IPEndPoint).Port
-        free.Stop()
+        Port = FreePort()
         Dim ready As New Threading.ManualResetEvent(False)
         Modem = New Process With {.StartInfo = New ProcessStartInfo("mono", "Modem.exe " & Port & " " & Folder) With {.UseShellExecute = False, .RedirectStandardOutput = True}}
         AddHandler Modem.OutputDataReceived, Sub(s, e) ready.Set()
