@@ -1,11 +1,11 @@
 #!/usr/bin/env bash
 # Installs the Debian packages VALNOTRA needs to build, run and be tested under Mono, the
 # it_IT.UTF-8 locale it runs in, the printer it prints to (CUPS with the cups-pdf printer "PDF";
-# the PDF lands in the user's ~/PDF) and the serial port stand-in's library. Does nothing for what
-# is already there.
+# the PDF lands in the user's ~/PDF, pdftotext reads it) and the serial port stand-in's library.
+# Does nothing for what is already there.
 set -euo pipefail
 need=""
-for p in mono-complete xvfb xauth locales cups printer-driver-cups-pdf python3-pyftpdlib socat gcc; do
+for p in mono-complete xvfb xauth locales cups printer-driver-cups-pdf poppler-utils python3-pyftpdlib socat gcc; do
   dpkg -s "$p" >/dev/null 2>&1 || need="$need $p"
 done
 if [ -n "$need" ]; then

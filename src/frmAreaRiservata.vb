@@ -256,7 +256,8 @@ Public Class frmAreaRiservata
             Periodo = ResourcesLang(170) & " : " & vbCrLf & DataFin.ToString("dd / MM / yyyy")
         Else
             lblIniDay.Text = ResourcesLang(145)
-            Periodo = ResourcesLang(170) & " : " & vbCrLf & ResourcesLang(171) & " " & DataIni.AddDays(1).ToString("dd / MM / yyyy") _
+            ' The year's DataIni is its first day; the other periods keep the day before it.
+            Periodo = ResourcesLang(170) & " : " & vbCrLf & ResourcesLang(171) & " " & If(rbAnnule.Checked, DataIni, DataIni.AddDays(1)).ToString("dd / MM / yyyy") _
                       & " - " & ResourcesLang(172) & " " & DataFin.ToString("dd / MM / yyyy")
         End If
         lblPeriodo.Text = Periodo
@@ -307,14 +308,14 @@ Public Class frmAreaRiservata
             ReDim Preserve LP(6)
             For i As Integer = 1 To 7 Step 1
                 ' These labels are the DayOfWeek enum names and are not taken from ResourcesLang.
-                LP(i - 1) = DataIni.AddDays(i - 1).DayOfWeek.ToString("g")
+                LP(i - 1) = DataIni.AddDays(i).DayOfWeek.ToString("g")
             Next
         Else                                                       '  Giornaliero
             ' Un solo giorno
             NPeriodi = 1
             ReDim Preserve LP(NPeriodi - 1)
             For i As Integer = 1 To NPeriodi Step 1
-                LP(i - 1) = DataIni.ToString("dd / MM / yyyy")
+                LP(i - 1) = DataFin.ToString("dd / MM / yyyy")
             Next
         End If
         ' Tipo di grafico

@@ -172,10 +172,10 @@ Public Class frmClienteUtenza
             MessageBox.Show(ex.Message, ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.Close()
         Finally
-            cmbUtenza.Enabled = True
-            cmbCliente.Enabled = True
-            txtPathFileWeek.Enabled = True
-            txtPathFileMonth.Enabled = True
+            cmbUtenza.Enabled = If(Admin_User <> 0, False, True)
+            cmbCliente.Enabled = If(Admin_User <> 0, False, True)
+            txtPathFileWeek.Enabled = If(Admin_User <> 0, False, True)
+            txtPathFileMonth.Enabled = If(Admin_User <> 0, False, True)
             FlgUpdate = False
         End Try
     End Sub

@@ -123,7 +123,7 @@ Public Class frmConfigModem
         Dim TotaleByte As Integer
         Dim PathFileConfig As String = String.Empty
         Dim CopiaFileOK As Boolean
-        Dim StreamReader As StreamReader = Nothing
+        Dim FileConfig As FileStream = Nothing
 
         Try
 
@@ -200,21 +200,16 @@ Public Class frmConfigModem
                     End With
 
 
-                    StreamReader = New StreamReader(PathFileConfig, System.Text.Encoding.Default)
+                    FileConfig = File.OpenRead(PathFileConfig)
 
                     Dim Risposta As String = String.Empty
                     Dim Totale As Integer = 0
-                    Dim chars(0) As Char
                     Dim bytes(0) As Byte
-                    Dim Valore_lettura2 As Integer
 
-                    ' The modem was told TotaleByte bytes, and this loop sends exactly one byte
-                    ' per character read. The two counts agree only while every character in the
-                    ' file is a single byte.
-                    Do While Not StreamReader.EndOfStream
-                        Valore_lettura2 = StreamReader.Read(chars, 0, 1)
-                        ' If Asc gives a value above 255, CByte throws.
-                        bytes(0) = CByte(Asc(chars(0)))
+                    ' The modem was told TotaleByte bytes, and this loop sends the file's bytes
+                    ' one at a time as they are on disk, so the two counts agree.
+                    Do While FileConfig.Position < FileConfig.Length
+                        bytes(0) = CByte(FileConfig.ReadByte())
                         Totale += 1
                         ' The UI thread is blocked by the sleeps and serial waits, so Refresh is
                         ' needed to repaint the counter.
@@ -227,7 +222,7 @@ Public Class frmConfigModem
                         If ComRS232.BytesToRead > 0 Then Risposta += ComRS232.ReadExisting
                     Loop
 
-                    StreamReader.Close()
+                    FileConfig.Close()
 
                     ' No command is sent here. This only waits for the OK that follows the
                     ' uploaded script.
@@ -266,8 +261,8 @@ Public Class frmConfigModem
 
 
         Catch ex As Exception
-            ' This catch also receives any exception from CByte below, so a character that cannot
-            ' become one byte ends the upload partway through, after a message.
+            ' This catch also receives any exception from the file or the port, so the upload ends
+            ' partway through after a message.
             MessageBox.Show(ex.Message, ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             'Chiudo la connessione com se e aperta

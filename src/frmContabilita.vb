@@ -409,7 +409,7 @@ Public Class frmContabilita
 
             lblIniDay.Text = ResourcesLang(145)
             Periodo = ResourcesLang(170) & " : " & vbCrLf _
-                      & ResourcesLang(171) & " " & DataIni.AddDays(1).ToString("dd / MM / yyyy") & " - " _
+                      & ResourcesLang(171) & " " & If(rbAnnule.Checked, DataIni, DataIni.AddDays(1)).ToString("dd / MM / yyyy") & " - " _
                       & ResourcesLang(172) & " " & DataFin.ToString("dd / MM / yyyy")
 
         End If
@@ -548,9 +548,10 @@ Public Class frmContabilita
         Else
 
             ' DataIni is rebuilt as the selected day itself, not the day before, and overwrites
-            ' the value from VisualizzaPeriodo after the totals were computed.
+            ' the value from VisualizzaPeriodo after the totals were computed: the week ends six
+            ' days later.
             DataIni = cmbIniDay.Text & " / " & (cmbMese.SelectedIndex + 1).ToString("00") & " / " & cmbAnno.Text
-            DataFin = DataIni.AddDays(7)
+            DataFin = DataIni.AddDays(6)
 
             If rbSettimanale.Checked Then
 

@@ -32,12 +32,10 @@ Public Class frmImpostazioniModem
 		Dim DimFile As Integer
 		Dim Comando As String = String.Empty
 		Dim Q As Boolean
-		Dim fileReader As System.IO.StreamReader = Nothing
+		Dim fileReader As System.IO.FileStream = Nothing
 		Dim myInfo As System.IO.FileInfo
 		Dim AsciiBuffer As Integer
 		Dim BytesToSend() As Byte
-		Dim CharToSend() As Char
-		Dim CharsReaded As Integer
 
 		Try
 			If MessageBox.Show(ResourcesLang(52), ResourcesLang(53), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
@@ -80,17 +78,14 @@ Public Class frmImpostazioniModem
 						frmWait.lblInfo.Text = ResourcesLang(64)
 						frmWait.Refresh()
 
-						fileReader = New System.IO.StreamReader(OpenFile.FileName, System.Text.Encoding.Default)
+						fileReader = System.IO.File.OpenRead(OpenFile.FileName)
 						Dim IndexByte As Integer = 0
-						CharToSend = New Char(0) {}
 						BytesToSend = New Byte(0) {}
 
-						' The modem expects exactly DimFile bytes after the prompt. Each character
-						' is written as one byte through Asc, so the count matches the file length
-						' only while Encoding.Default is a single-byte code page.
-						While fileReader.EndOfStream <> True
-							CharsReaded = fileReader.Read(CharToSend, 0, 1)
-							BytesToSend(0) = CByte(Asc(CharToSend(0)))
+						' The modem expects exactly DimFile bytes after the prompt: the file's bytes
+						' are written one at a time as they are on disk.
+						While fileReader.Position < fileReader.Length
+							BytesToSend(0) = CByte(fileReader.ReadByte())
 							IndexByte += 1
 
 							frmWait.lblInfo.Text = ResourcesLang(64) & " " & IndexByte.ToString

@@ -337,7 +337,7 @@ Public Class frmOpzioni
         Dim Directory As String = IO.Path.GetDirectoryName(My.Settings.DirLogo.Replace("\"c, IO.Path.DirectorySeparatorChar))                                                         ' Definisco la directory di lavoro
         ' The chosen image goes into the folder of the current logo. Example: DirLogo
         ' C:\W\Logo\Kernel.png and a pick of D:\img\a.png give C:\W\Logo\a.png.
-        Dim Destinazione As String = Directory & "\" & IO.Path.GetFileName(Sorgente)                                                    ' Definizione del file da copiare nella directory di lavoro
+        Dim Destinazione As String = Directory & IO.Path.DirectorySeparatorChar & IO.Path.GetFileName(Sorgente)                                                    ' Definizione del file da copiare nella directory di lavoro
         ' File.Copy throws when source and destination are the same file, so choosing the logo
         ' already in place skips the copy. With overwrite True, a file of the same name in that
         ' folder is replaced.

@@ -58,6 +58,8 @@ Public Class frmPrint
         ' Stampa il logo e il testo della contabilità, pagina dopo pagina
         ' --------------------------------------------------------------------------
         Dim Testo As String = frmContabilita.rtbContabilita.Text
+        ' Mono's printer Graphics prints one unit as 1 pt, not as 1/100 inch like the page's bounds.
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not PrintDocument.PrintController.IsPreview Then e.Graphics.ScaleTransform(0.72F, 0.72F)
         Dim Carattere As New Font(FontFamily.GenericMonospace, 10)
         ' The font shrinks until the longest line of the bill fits the width of the page.
         Dim Larghezza As Single = Testo.Split(vbLf(0)).Max(Function(Riga) e.Graphics.MeasureString(Riga, Carattere).Width)
@@ -72,7 +74,7 @@ Public Class frmPrint
         End If
         FaseStampa = 1
         AreaDisponibile = New RectangleF(e.MarginBounds.Left, y, e.MarginBounds.Width, e.MarginBounds.Bottom - y)
-        CustomFormat = New StringFormat(StringFormatFlags.LineLimit)
+        CustomFormat = New StringFormat(StringFormatFlags.LineLimit Or StringFormatFlags.NoClip)
         ' Only whole lines that fit the area are printed; the rest goes on the next page.
         DimensioniTesto = e.Graphics.MeasureString(Testo.Substring(SaveI), Carattere, AreaDisponibile.Size, CustomFormat, Characters_Fitted, Line_Filled)
         e.Graphics.DrawString(Testo.Substring(SaveI, Characters_Fitted), Carattere, Brushes.Black, AreaDisponibile, CustomFormat)

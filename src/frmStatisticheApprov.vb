@@ -256,8 +256,9 @@ Public Class frmStatisticheApprov
             Periodo = ResourcesLang(170) + " : " & vbCrLf & DataFin.ToString("dd / MM / yyyy")
         Else
             lblIniDay.Text = ResourcesLang(145)
-            ' AddDays(1) shows the first day of the range rather than the shifted DataIni.
-            Periodo = ResourcesLang(170) + " : " & vbCrLf & ResourcesLang(171) & " " & DataIni.AddDays(1).ToString("dd / MM / yyyy") &
+            ' AddDays(1) shows the first day of the range rather than the shifted DataIni; the
+            ' year's DataIni is its first day already.
+            Periodo = ResourcesLang(170) + " : " & vbCrLf & ResourcesLang(171) & " " & If(rbAnnule.Checked, DataIni, DataIni.AddDays(1)).ToString("dd / MM / yyyy") &
                 " - " & ResourcesLang(172) & " " & DataFin.ToString("dd / MM / yyyy")
         End If
         lblPeriodo.Text = Periodo

@@ -87,13 +87,14 @@ Public Class DeviceTests
                 Using New Dialogs(Sub(f)
                                       If TypeOf f Is frmClienteUtenza Then
                                           Dim c As frmClienteUtenza = CType(f, frmClienteUtenza)
-                                          seen = c.lblValCredit.Text & " | " & c.lblValPower.Text & " | " & c.lblValEnergy.Text
+                                          ' After the reading a customer still cannot choose another utenza or customer.
+                                          seen = c.lblValCredit.Text & " | " & c.lblValPower.Text & " | " & c.lblValEnergy.Text & " | " & c.cmbUtenza.Enabled & " " & c.cmbCliente.Enabled
                                           c.btnOK.PerformClick()
                                       End If
                                   End Sub)
                     main.btnClienteUtenza.PerformClick()
                 End Using
-                Assert.Equal("12 Euro | 850 W | 210,25 kWh", seen)
+                Assert.Equal("12 Euro | 850 W | 210,25 kWh | False False", seen)
             Finally
                 main.Close()
                 Admin_User = 0

@@ -17,8 +17,9 @@ Public Class ModemTests
 
     <Fact>
     Public Sub AScriptIsDownloadedToTheModemByteForByteAndStarted()
-        Dim script As String = Path.Combine(Path.GetTempPath(), "report.py")
-        File.WriteAllText(script, "import MDM" & vbLf & "print('ok')" & vbLf)
+        ' A compiled script holds bytes above 127.
+        Dim script As String = Path.Combine(Path.GetTempPath(), "report.pyo")
+        File.WriteAllBytes(script, {3, 243, 13, 10, 200, 255, 128, 65, 0, 10})
         Settings.Impianto_Modem = True
         Settings.Save()
         Using modem As New ModemStandIn(), port As New SerialStandIn(modem.Port)
@@ -30,7 +31,7 @@ Public Class ModemTests
                                                          End Using
                                                          m.btnOK.PerformClick()
                                                      End Sub)
-                Assert.Equal(File.ReadAllBytes(script), File.ReadAllBytes(Path.Combine(modem.Folder, "report.py")))
+                Assert.Equal(File.ReadAllBytes(script), File.ReadAllBytes(Path.Combine(modem.Folder, "report.pyo")))
                 Assert.Contains("Scarica Script | Script scaricato e avviato", d.Messages)
             Finally
                 main.Close()
@@ -45,6 +46,7 @@ Public Class ModemTests
         Using modem As New ModemStandIn(), port As New SerialStandIn(modem.Port)
             Dim main As MDIMain = Start(0)
             Dim seen As New List(Of String)
+            MAIL_SUBJECT = "Letture già fatte"
             Try
                 Dim d As Dialogs = ModemWindow(main, Sub(m)
                                                          Using New Dialogs(Sub(f)
@@ -69,6 +71,7 @@ Public Class ModemTests
                 Assert.Equal({"True", "False ''", "True False"}, seen)
                 Assert.Contains("Download Configurazione | Configurazione scaricata nel modem", d.Messages)
                 Assert.Equal(File.ReadAllBytes(Path.Combine(Application.StartupPath, "ConfigModem.bin")), File.ReadAllBytes(Path.Combine(modem.Folder, "ConfigModem.bin")))
+                Assert.Contains("MAIL_SUBJECT=Letture già fatte", File.ReadAllLines(Path.Combine(modem.Folder, "ConfigModem.bin")))
                 Assert.Contains("FTP_Server=ftp.example.com", File.ReadAllLines(Path.Combine(Application.StartupPath, "ImpiantoModem.txt")))
             Finally
                 main.Close()

@@ -49,14 +49,14 @@ Public Class OptionsTests
             Options(main, Sub(o)
                               For Each lingua As Integer In {1, 2, 3, 0}
                                   o.cmbLinguaPC.SelectedIndex = lingua
-                                  seen.Add(main.btnConfigImpianto.Text & " | " & o.lblTitolo.Text & " | " & main.tssLinguaPC.Text)
+                                  seen.Add(main.btnConfigImpianto.Text & " | " & o.lblTitolo.Text & " | " & main.tssLinguaPC.Text & " | " & ResourcesLang(147))
                               Next
                               o.btnAnnulla.PerformClick()
                           End Sub)
-            Assert.Equal({"Plant Configurator [ F1 ] | Options | English",
-                          "Konfigurator Instalacji [ F1 ] | Opcje | Polski",
-                          "Anlagenkonfigurator [ F1 ] | Optionen | Deutsch",
-                          "Configuratore Impianto [ F1 ] | Opzioni | Italiano"}, seen)
+            Assert.Equal({"Plant Configurator [ F1 ] | Options | English | Time Band",
+                          "Konfigurator Instalacji [ F1 ] | Opcje | Polski | Strefa Taryfowa",
+                          "Anlagenkonfigurator [ F1 ] | Optionen | Deutsch | Tarifzone",
+                          "Configuratore Impianto [ F1 ] | Opzioni | Italiano | Fascia Oraria"}, seen)
         Finally
             main.Close()
         End Try
@@ -93,19 +93,26 @@ Public Class OptionsTests
         Using b As New Drawing.Bitmap(40, 20)
             b.Save(picked, Drawing.Imaging.ImageFormat.Png)
         End Using
-        Dim shown As Boolean
+        Dim copy As String = Path.Combine(Application.StartupPath, "Logo", "nuovo_logo.png")
+        Dim shown As New List(Of Boolean)
         Dim logo As String = Settings.DirLogo
         Try
             Options(main, Sub(o)
-                              Using New Dialogs(Sub(f) If f.Text = ResourcesLang(134) Then Dialogs.ChooseFile(f, picked))
-                                  o.btnLogo.PerformClick()
-                              End Using
-                              shown = o.PicLogo.Image IsNot Nothing AndAlso o.PicLogo.Image.Width = 40
-                              o.btnAnnulla.PerformClick()
+                              ' Chosen a second time, the logo already in the Logo folder is only set.
+                              Try
+                                  For Each chosen As String In {picked, copy}
+                                      Using New Dialogs(Sub(f) If f.Text = ResourcesLang(134) Then Dialogs.ChooseFile(f, chosen))
+                                          o.btnLogo.PerformClick()
+                                      End Using
+                                      shown.Add(o.PicLogo.Image IsNot Nothing AndAlso o.PicLogo.Image.Width = 40)
+                                  Next
+                              Finally
+                                  o.btnAnnulla.PerformClick()
+                              End Try
                           End Sub)
-            Assert.True(shown)
-            Assert.True(File.Exists(Path.Combine(Application.StartupPath, "Logo", "nuovo_logo.png")))
-            Assert.EndsWith("Logo\nuovo_logo.png", Settings.DirLogo)
+            Assert.Equal({True, True}, shown)
+            Assert.Equal(New FileInfo(picked).Length, New FileInfo(copy).Length)
+            Assert.Equal(copy, Settings.DirLogo)
         Finally
             main.Close()
             Settings.DirLogo = logo
