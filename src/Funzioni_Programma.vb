@@ -296,12 +296,12 @@ Module Funzioni_Programma
             MessageBox.Show(ex.Message, ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
-    Public Sub FindMaxDay(ByVal SelMonth As Integer)
+    Public Sub FindMaxDay(ByVal SelMonth As Integer, ByVal SelYear As Integer)
         Select Case SelMonth
             Case 4, 6, 9, 11
                 MaxDay = 30
             Case 2
-                MaxDay = 28
+                MaxDay = If(Date.IsLeapYear(SelYear), 29, 28)
             Case Else
                 MaxDay = 31
         End Select
@@ -702,9 +702,9 @@ Module Funzioni_Programma
                 Id_Utenza += +1
             Next
         Next
-        DataIni = CDate("01/" & CStr(Today.Month) & "/" & CStr(Today.Year))
-        FindMaxDay(Today.Month)
-        DataFin = CDate(CStr(MaxDay) & "/" & CStr(Today.Month) & "/" & CStr(Today.Year))
+        DataIni = New Date(Today.Year, Today.Month, 1)
+        FindMaxDay(Today.Month, Today.Year)
+        DataFin = New Date(Today.Year, Today.Month, MaxDay)
 
         Id_Periodo_Sel = 1
         Clear_Y_Day_FTP()
@@ -738,6 +738,7 @@ Module Funzioni_Programma
                 frmWait.BringToFront()
                 If Read_All(Id_Utenza) = False Then
                     MsgError = "Errore nella lettura dei valori : " & (Id_Utenza + 1).ToString
+                    ChiudiSerRem()
                     Id_Utenza = SaveIdUtenza
                     frmWait.Close()
                     MessageBox.Show(MsgError, ResourcesLang(4) & " [C]", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -928,6 +929,8 @@ Module Funzioni_Programma
                         System.Threading.Thread.Sleep(1000)
                     End Try
                 Loop While Not res AndAlso idCount < 3
+                ' A target that failed every try ends the upload, whatever the next one does.
+                If Not res Then Exit For
             Next
         Loop While Not res AndAlso idCount < 3
         Return res
@@ -954,7 +957,7 @@ Module Funzioni_Programma
                 Dim CurrentDate As Date
                 For IdWeek As Integer = 0 To 6
                     CurrentDate = DataIni.AddDays(IdWeek)
-                    FilesTotal = WorkDirectory & "\Archive\Totals\" & (DataIni.Year.ToString.PadLeft(4, "0") & "\")
+                    FilesTotal = WorkDirectory & "\Archive\Totals\" & (CurrentDate.Year.ToString.PadLeft(4, "0") & "\")
                     FilesTotal &= (CurrentDate.Month.ToString.PadLeft(2, "0")) & "_" & CurrentDate.Day.ToString.PadLeft(2, "0") & ".csv"
                     Somma_Totale(FilesTotal)
                 Next
@@ -1040,7 +1043,9 @@ Module Funzioni_Programma
                 Valori = LineeFileUtenza(Riga).Split(";")
                 If Valori.Count = 5 OrElse Valori.Count = 6 Then
                     dummy = False
-                    If Valori(0) >= DataIni AndAlso Valori(0) <= DataFin Then dummy = True
+                    ' The day is written "dd / MM / yyyy" and read so whatever the culture.
+                    Dim Giorno As Date = Date.ParseExact(Valori(0), "dd / MM / yyyy", Globalization.CultureInfo.InvariantCulture)
+                    If Giorno >= DataIni AndAlso Giorno <= DataFin Then dummy = True
                     If dummy Then
                         If Id_Periodo_Sel <> 0 Then
                             'Memorizzo il giorno per le proiezioni in linea con il periodo estratto dal file
@@ -1060,8 +1065,8 @@ Module Funzioni_Programma
                                         IdFascia += +1
                                     End If
                                 Else
-                                    If DataIni.AddDays(1) <> CDate(Valori(0)) Then
-                                        IdFascia = (CDate(Valori(0)) - DataIni.AddDays(1)).Days
+                                    If DataIni.AddDays(1) <> Giorno Then
+                                        IdFascia = (Giorno - DataIni.AddDays(1)).Days
                                     End If
                                     IdFascia += +1
                                 End If
@@ -1221,7 +1226,7 @@ Module Funzioni_Programma
             TrovaIdContatore(Nodo)
             Dim Posizione As String
             For idUtenza As Integer = 0 To 3 'Fino a 4 Utenze
-                Posizione = ReadData.Substring(12 + (16 * idUtenza), 4) & ReadData.Substring(8 + (16 * idUtenza), 4) & ReadData.Substring(4 + (16 * idUtenza), 4) & ReadData.Substring(0 + (16 * idUtenza), 4)
+                Posizione = If(ReadData = "Read Error", ReadData, ReadData.Substring(12 + (16 * idUtenza), 4) & ReadData.Substring(8 + (16 * idUtenza), 4) & ReadData.Substring(4 + (16 * idUtenza), 4) & ReadData.Substring(0 + (16 * idUtenza), 4))
                 If (AnalizzaRisposta(Posizione) = False) Then
                     MessageBox.Show(ResourcesLang(69) & " [D]", ResourcesLang(211) & " : " & ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
                     FlgOK = False
@@ -1315,7 +1320,7 @@ Module Funzioni_Programma
             TrovaIdContatore(Nodo)
             Dim Posizione As String
             For idUtenza As Integer = 0 To ElencoContatori(IdCnt).Num_Utenze - 1
-                Posizione = ReadData.Substring(12 + (16 * idUtenza), 4) & ReadData.Substring(8 + (16 * idUtenza), 4) & ReadData.Substring(4 + (16 * idUtenza), 4) & ReadData.Substring(0 + (16 * idUtenza), 4)
+                Posizione = If(ReadData = "Read Error", ReadData, ReadData.Substring(12 + (16 * idUtenza), 4) & ReadData.Substring(8 + (16 * idUtenza), 4) & ReadData.Substring(4 + (16 * idUtenza), 4) & ReadData.Substring(0 + (16 * idUtenza), 4))
                 If (AnalizzaRisposta(Posizione) = False) Then
                     MessageBox.Show(ResourcesLang(69) & " [D]", ResourcesLang(211) & " : " & ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
                     FlgOk = False
@@ -1407,7 +1412,7 @@ Module Funzioni_Programma
             TrovaIdContatore(Nodo)
             Dim Posizione As String
             For idUtenza As Integer = 0 To ElencoContatori(IdCnt).Num_Utenze - 1
-                Posizione = ReadData.Substring(12 + (16 * idUtenza), 4) & ReadData.Substring(8 + (16 * idUtenza), 4) & ReadData.Substring(4 + (16 * idUtenza), 4) & ReadData.Substring(0 + (16 * idUtenza), 4)
+                Posizione = If(ReadData = "Read Error", ReadData, ReadData.Substring(12 + (16 * idUtenza), 4) & ReadData.Substring(8 + (16 * idUtenza), 4) & ReadData.Substring(4 + (16 * idUtenza), 4) & ReadData.Substring(0 + (16 * idUtenza), 4))
                 If (AnalizzaRisposta(Posizione) = False) Then
                     MessageBox.Show(ResourcesLang(69) & " [D]", ResourcesLang(211) & " : " & ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
                     FlgOK = False
@@ -1430,10 +1435,15 @@ Module Funzioni_Programma
         If FlgOK Then
             Threading.Thread.Sleep(ATTESA)
             Dim ReadData2 As String = ReadAddress(832.ToString, "DOUBLE_WIDE")
-            TrovaIdContatore(Nodo)
-            For idUtenza As Integer = 0 To ElencoContatori(IdCnt).Num_Utenze - 1 'Fino a 4 Utenze
-                ElencoContatori(IdCnt).ElencoUtenze(idUtenza).Potenza = Math.Round((Convert.ToInt32(ReadData2.Substring(12 - (4 * idUtenza), 4), 16) / 10), 1)
-            Next
+            If ReadData2 = "Read Error" Then
+                MessageBox.Show(ResourcesLang(69) & " [D]", ResourcesLang(222) & " : " & ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                FlgOK = False
+            Else
+                TrovaIdContatore(Nodo)
+                For idUtenza As Integer = 0 To ElencoContatori(IdCnt).Num_Utenze - 1 'Fino a 4 Utenze
+                    ElencoContatori(IdCnt).ElencoUtenze(idUtenza).Potenza = Math.Round((Convert.ToInt32(ReadData2.Substring(12 - (4 * idUtenza), 4), 16) / 10), 1)
+                Next
+            End If
         End If
         'Comando Risalita Energia Utenza--------------------------------------------------
         If FlgOK Then
@@ -1450,7 +1460,7 @@ Module Funzioni_Programma
             Dim ReadData3 As String = ReadAddress(832.ToString, "ALL")
             TrovaIdContatore(Nodo)
             For idUtenza As Integer = 0 To ElencoContatori(IdCnt).Num_Utenze - 1
-                Dim Posizione3 As String = ReadData3.Substring(12 + (16 * idUtenza), 4) & ReadData3.Substring(8 + (16 * idUtenza), 4) & ReadData3.Substring(4 + (16 * idUtenza), 4) & ReadData3.Substring(0 + (16 * idUtenza), 4)
+                Dim Posizione3 As String = If(ReadData3 = "Read Error", ReadData3, ReadData3.Substring(12 + (16 * idUtenza), 4) & ReadData3.Substring(8 + (16 * idUtenza), 4) & ReadData3.Substring(4 + (16 * idUtenza), 4) & ReadData3.Substring(0 + (16 * idUtenza), 4))
                 If (AnalizzaRisposta(Posizione3) = False) Then
                     MessageBox.Show(ResourcesLang(69) & " [D]", ResourcesLang(223) & " : " & ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
                     FlgOK = False
@@ -1471,6 +1481,7 @@ Module Funzioni_Programma
             Next
             Threading.Thread.Sleep(ATTESA)
             Dim ReadData2 As String = ReadAddress((1024 + ((Nodo \ 4) * 32)).ToString, "DOUBLE_WIDE")
+            If ReadData2 = "Read Error" Then Return False
             TrovaIdContatore(Nodo)
             For idUtenza As Integer = 0 To ElencoContatori(IdCnt).Num_Utenze - 1 'Fino a 4 Utenze
                 ElencoContatori(IdCnt).ElencoUtenze(idUtenza).Potenza = Math.Round((Convert.ToInt32(ReadData2.Substring((4 * (ElencoContatori(IdCnt).Num_Utenze - (idUtenza) - 1)), 4), 16) / 10), 1)

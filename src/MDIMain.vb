@@ -393,9 +393,10 @@ Public Class MDIMain
         'creazione stringa da inviare
         Thread.Sleep(2)
         Dim outstr As String
-        ' Only t from 0 to 2 is accepted. A larger t throws before anything is sent, and in
-        ' btnScarica that lands in its Catch and ends the download.
-        If t > 2 Then Throw New ArgumentException(ResourcesLang(4) & " : " & ResourcesLang(178))
+        ' Only t from 0 to 3, the four tries of each loop in btnScarica, is accepted. A larger t
+        ' throws before anything is sent, and in btnScarica that lands in its Catch and ends the
+        ' download.
+        If t > 3 Then Throw New ArgumentException(ResourcesLang(4) & " : " & ResourcesLang(178))
         Dim TmpAddress As String = Hex(&H2000000 + PartialOffset).PadLeft(8, "0"c)
         Dim checkstring = "00q" & TmpAddress & "04"
         ' The frame is STX, then the check string, its CalcolaCheck checksum, and ETX.

@@ -176,7 +176,7 @@ Public Class frmAreaRiservata
 
     Private Sub CaricaGiorni()
         ' Trova il numero massimo di giorni del mese
-        FindMaxDay(cmbMese.SelectedIndex + 1)
+        FindMaxDay(cmbMese.SelectedIndex + 1, CInt(cmbAnno.Text))
         cmbIniDay.Items.Clear()
         ' MaxDay is read only after FindMaxDay has run for the selected month. It must be at least
         ' 1, or the list stays empty.
@@ -222,29 +222,27 @@ Public Class frmAreaRiservata
     Public Sub VisualizzaPeriodo()
         ' Visualizza il periodo che si sta visualizzando
         If rbAnnule.Checked = True Then                 '   Annule
-            ' The date strings are built day first, so CDate reads them as intended only under a
-            ' culture that parses day before month.
-            DataIni = CDate("01/01/" & cmbAnno.Text)
-            DataFin = CDate("31/12/" & cmbAnno.Text)
+            DataIni = New Date(CInt(cmbAnno.Text), 1, 1)
+            DataFin = New Date(CInt(cmbAnno.Text), 12, 31)
             Id_Periodo_Sel = 0
         ElseIf rbMensile.Checked = True Then            '   Mensile
-            DataIni = CDate("01/" & cmbMese.SelectedIndex + 1 & "/" & cmbAnno.Text)
+            DataIni = New Date(CInt(cmbAnno.Text), cmbMese.SelectedIndex + 1, 1)
             ' DataIni becomes the last day of the previous month, and DataFin the month's last day
             ' taken from MaxDay.
             DataIni = DataIni.AddDays(-1)
             ' MaxDay is the value left by the last CaricaGiorni call, so the month combo and
             ' MaxDay must stay in step.
-            DataFin = CDate(MaxDay.ToString & "/" & cmbMese.SelectedIndex + 1 & "/" & cmbAnno.Text)
+            DataFin = New Date(CInt(cmbAnno.Text), cmbMese.SelectedIndex + 1, MaxDay)
             Id_Periodo_Sel = 1
         ElseIf rbSettimanale.Checked = True Then        '   Settimanale
-            DataIni = CDate(cmbIniDay.Text & "/" & (cmbMese.SelectedIndex + 1).ToString("00") & "/" & cmbAnno.Text)
+            DataIni = New Date(CInt(cmbAnno.Text), cmbMese.SelectedIndex + 1, CInt(cmbIniDay.Text))
             ' DataIni is moved to the day before the start, and the period text adds one day back.
             ' Start 10 gives DataIni 9 and DataFin 16, shown as 10 to 16, seven days.
             DataIni = DataIni.AddDays(-1)
             DataFin = DataIni.AddDays(7)
             Id_Periodo_Sel = 2
         Else                                            '   Giornaliero
-            DataIni = CDate(cmbIniDay.Text & "/" & (cmbMese.SelectedIndex + 1).ToString("00") & "/" & cmbAnno.Text)
+            DataIni = New Date(CInt(cmbAnno.Text), cmbMese.SelectedIndex + 1, CInt(cmbIniDay.Text))
             DataFin = DataIni
             ' DataFin is the chosen day and DataIni the day before it.
             DataIni = DataIni.AddDays(-1)

@@ -158,13 +158,15 @@ Public Class frmClienteUtenza
 
             idUt = cmbUtenza.SelectedIndex + 0
             If Funzioni_Programma.Read_All(idUt) Then
-                ' The selection index is reduced Mod 4 to index the point inside
-                ' ElencoContatori(IdCnt): selection 6 reads ElencoUtenze(2).
-                lblValCredit.Text = ElencoContatori(IdCnt).ElencoUtenze(cmbUtenza.SelectedIndex Mod 4).Credito.ToString
+                ' The points of the meters before ElencoContatori(IdCnt) are counted off the
+                ' selection, to index the point inside that meter: with two CEMC02, selection 3
+                ' reads ElencoUtenze(1) of the second.
+                idUt -= ElencoContatori.Take(IdCnt).Sum(Function(c) c.Num_Utenze)
+                lblValCredit.Text = ElencoContatori(IdCnt).ElencoUtenze(idUt).Credito.ToString
                 lblValCredit.Text &= " " & str
-                lblValPower.Text = ElencoContatori(IdCnt).ElencoUtenze(cmbUtenza.SelectedIndex Mod 4).Potenza.ToString
+                lblValPower.Text = ElencoContatori(IdCnt).ElencoUtenze(idUt).Potenza.ToString
                 lblValPower.Text &= " W"
-                lblValEnergy.Text = ElencoContatori(IdCnt).ElencoUtenze(cmbUtenza.SelectedIndex Mod 4).Energia.ToString
+                lblValEnergy.Text = ElencoContatori(IdCnt).ElencoUtenze(idUt).Energia.ToString
                 lblValEnergy.Text &= " kWh"
             End If
         Catch ex As Exception

@@ -265,6 +265,8 @@ Public Class frmConfigModem
             ' partway through after a message.
             MessageBox.Show(ex.Message, ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
+            ' The script file is closed here too when the upload stops partway.
+            If FileConfig IsNot Nothing Then FileConfig.Close()
             'Chiudo la connessione com se e aperta
             Termina()
             ' Finally runs on every exit, including a No answer and the early Exit Sub, so Termina

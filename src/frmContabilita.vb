@@ -51,12 +51,13 @@ Public Class frmContabilita
 
         Try
             ' On failure the setting is reset to the logo under WorkDirectory and saved, and the
-            ' second load has no handler of its own.
-            PicLogo.Image = Image.FromFile(My.Settings.DirLogo.Replace("\"c, IO.Path.DirectorySeparatorChar))
+            ' second load has no handler of its own. The logo is read into memory, so its file is
+            ' not held open while the window is kept.
+            PicLogo.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(My.Settings.DirLogo.Replace("\"c, IO.Path.DirectorySeparatorChar))))
         Catch ex As Exception
             My.Settings.DirLogo = WorkDirectory & "\Logo\Kernel.png"
             My.Settings.Save()
-            PicLogo.Image = Image.FromFile(My.Settings.DirLogo.Replace("\"c, IO.Path.DirectorySeparatorChar))
+            PicLogo.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(My.Settings.DirLogo.Replace("\"c, IO.Path.DirectorySeparatorChar))))
         End Try
 
         Try
@@ -285,11 +286,11 @@ Public Class frmContabilita
 
     ''' <summary>
     ''' The day list runs from 1 to MaxDay, which is read after FindMaxDay is called with the
-    ''' 1-based month, and the first day is selected.
+    ''' 1-based month and the year, and the first day is selected.
     ''' </summary>
     Private Sub CaricaGiorni()
 
-        FindMaxDay(cmbMese.SelectedIndex + 1)
+        FindMaxDay(cmbMese.SelectedIndex + 1, CInt(cmbAnno.Text))
 
         cmbIniDay.Items.Clear()
 
@@ -366,32 +367,30 @@ Public Class frmContabilita
 
         If rbAnnule.Checked Then
 
-            ' These strings become dates through Visual Basic conversion under the current
-            ' culture, so their day-first order relies on a day/month/year culture.
-            DataIni = "01/01/" & cmbAnno.Text
-            DataFin = "31/12/" & cmbAnno.Text
+            DataIni = New Date(CInt(cmbAnno.Text), 1, 1)
+            DataFin = New Date(CInt(cmbAnno.Text), 12, 31)
             Id_Periodo_Sel = 0
 
         ElseIf rbMensile.Checked Then
 
-            DataIni = "01/" & cmbMese.SelectedIndex + 1 & "/" & cmbAnno.Text
+            DataIni = New Date(CInt(cmbAnno.Text), cmbMese.SelectedIndex + 1, 1)
             ' DataIni is moved to the day before the first day of the period, so it marks an
             ' exclusive start, and the displayed start adds that day back. March 2017 gives
             ' 28/02/2017 to 31/03/2017.
             DataIni = DataIni.AddDays(-1)
-            DataFin = MaxDay.ToString & "/" & cmbMese.SelectedIndex + 1 & "/" & cmbAnno.Text
+            DataFin = New Date(CInt(cmbAnno.Text), cmbMese.SelectedIndex + 1, MaxDay)
             Id_Periodo_Sel = 1
 
         ElseIf rbSettimanale.Checked Then
 
-            DataIni = cmbIniDay.Text & "/" & (cmbMese.SelectedIndex + 1).ToString("00") & "/" & cmbAnno.Text
+            DataIni = New Date(CInt(cmbAnno.Text), cmbMese.SelectedIndex + 1, CInt(cmbIniDay.Text))
             DataIni = DataIni.AddDays(-1)
             DataFin = DataIni.AddDays(7)
             Id_Periodo_Sel = 2
 
         Else
 
-            DataIni = cmbIniDay.Text & "/" & (cmbMese.SelectedIndex + 1).ToString("00") & "/" & cmbAnno.Text
+            DataIni = New Date(CInt(cmbAnno.Text), cmbMese.SelectedIndex + 1, CInt(cmbIniDay.Text))
             DataFin = DataIni
             DataIni = DataIni.AddDays(-1)
             Id_Periodo_Sel = 3
@@ -550,7 +549,7 @@ Public Class frmContabilita
             ' DataIni is rebuilt as the selected day itself, not the day before, and overwrites
             ' the value from VisualizzaPeriodo after the totals were computed: the week ends six
             ' days later.
-            DataIni = cmbIniDay.Text & " / " & (cmbMese.SelectedIndex + 1).ToString("00") & " / " & cmbAnno.Text
+            DataIni = New Date(CInt(cmbAnno.Text), cmbMese.SelectedIndex + 1, CInt(cmbIniDay.Text))
             DataFin = DataIni.AddDays(6)
 
             If rbSettimanale.Checked Then

@@ -145,10 +145,9 @@ Public Class frmCostiCredito
             If Not Read_Credit(iUtenza) Then
                 lblValCreditoAttuale.Text = "0"
             Else
-                ' The combo index runs over every supply point of every meter, but only its
-                ' position within one meter's list is used here. For example, item 6 reads
-                ' ElencoUtenze(2) of meter IdCnt.
-                lblValCreditoAttuale.Text = ElencoContatori(IdCnt).ElencoUtenze(cmbUtenza.SelectedIndex Mod 4).Credito.ToString
+                ' The combo index runs over every supply point of every meter; the points of the
+                ' meters before IdCnt are counted off it to give its place in that meter's list.
+                lblValCreditoAttuale.Text = ElencoContatori(IdCnt).ElencoUtenze(iUtenza - ElencoContatori.Take(IdCnt).Sum(Function(c) c.Num_Utenze)).Credito.ToString
             End If
 
             ' On a failed cost read the boxes keep whatever values they held before.
@@ -231,9 +230,9 @@ Public Class frmCostiCredito
                     ' The credit was written but could not be read back.
                     lblValCreditoAttuale.Text = "Error"
                 Else
-                    ' Same index mapping as in AggiornaCostiCredito: the combo position Mod 4
-                    ' picks the entry within ElencoContatori(IdCnt).ElencoUtenze.
-                    lblValCreditoAttuale.Text = ElencoContatori(IdCnt).ElencoUtenze(cmbUtenza.SelectedIndex Mod 4).Credito.ToString
+                    ' Same index mapping as in AggiornaCostiCredito: the combo position less the
+                    ' points of the meters before IdCnt picks the entry within its ElencoUtenze.
+                    lblValCreditoAttuale.Text = ElencoContatori(IdCnt).ElencoUtenze(iUtenza - ElencoContatori.Take(IdCnt).Sum(Function(c) c.Num_Utenze)).Credito.ToString
                 End If
                 MessageBox.Show(ResourcesLang(105), ResourcesLang(207), MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
@@ -336,6 +335,9 @@ Public Class frmCostiCredito
             MessageBox.Show(ex.Message, ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
 
+            ' Text that is no number, such as a pasted word, becomes "0" as an empty box does.
+            Dim Valore As Single
+            If Not Single.TryParse(ObjCtrl.Text, Valore) Then ObjCtrl.Text = "0"
             ' The text is clamped to 0…4294967295 (the UInt32 maximum). For example, "5000000000"
             ' becomes "4294967295". Convert.ToSingle uses the current culture.
             If Convert.ToSingle(ObjCtrl.Text) < MinValueText Then ObjCtrl.Text = MinValueText.ToString

@@ -123,7 +123,9 @@ Public Class frmImpostazioniModem
 		Catch ex As Exception
 			MessageBox.Show(ex.Message, ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
 		Finally
-			' Finally also runs after Exit Sub, so frmWait is closed on every path.
+			' Finally also runs after Exit Sub, so frmWait is closed on every path, and the script
+			' file when the upload stops partway.
+			If fileReader IsNot Nothing Then fileReader.Close()
 			Termina()
 			If frmWait.Visible = True Then
 				frmWait.Close()

@@ -111,6 +111,9 @@ Public Class frmInvioEmail
                 MessageBox.Show(ResourcesLang(130), ResourcesLang(126), MessageBoxButtons.OK, MessageBoxIcon.Information)
             Catch exc As Exception
                 MessageBox.Show(exc.Message, ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Finally
+                ' After a failed send too, so the next send can open the temporary logo again.
+                If oFileStream IsNot Nothing Then oFileStream.Close()
             End Try
         End If
     End Sub

@@ -54,8 +54,9 @@ Public Class frmManutenzione
                     risposta = ReadAddress(indirizzo.ToString, "DOUBLE_WIDE")
 
                     ' Exit For leaves only the inner loop; the outer loop goes on with the next
-                    ' counter.
+                    ' counter, whose first utility the index is moved on to.
                     If AnalizzaRisposta(risposta) = False Then
+                        indice_manutenzioni = indice_manutenzioni + ElencoContatori(i).Num_Utenze - j
                         Exit For
                     End If
 

@@ -86,11 +86,11 @@ Public Class frmOpzioni
         ' every handler.
         Call SetupEventHandlers()
         Try
-            PicLogo.Image = Image.FromFile(My.Settings.DirLogo.Replace("\"c, IO.Path.DirectorySeparatorChar))                                                         ' Immagine percorso completo
+            PicLogo.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(My.Settings.DirLogo.Replace("\"c, IO.Path.DirectorySeparatorChar))))                                                         ' Immagine percorso completo
         Catch ex As Exception
             My.Settings.DirLogo = WorkDirectory & "\Logo" & "\" & "Kernel.png"
             My.Settings.Save()
-            PicLogo.Image = Image.FromFile(My.Settings.DirLogo.Replace("\"c, IO.Path.DirectorySeparatorChar))                                                         ' Immagine percorso completo
+            PicLogo.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(My.Settings.DirLogo.Replace("\"c, IO.Path.DirectorySeparatorChar))))                                                         ' Immagine percorso completo
         End Try
         Call CambiaVisualizzazione()                                                                                    ' Cambia visualizzazione
         FlgOnLoad = False
@@ -264,9 +264,8 @@ Public Class frmOpzioni
         My.Settings.IP_Port = txtPort.Text
         Call SalvaConfigurazioneFTP()
         My.Settings.SMTP_Server = txtSMTP_Server.Text
-        ' Empty text makes CInt throw here. By then the theme is applied and the FTP settings are
-        ' saved, but the settings below are not.
-        My.Settings.SMTP_Port = CInt(txtSMTP_Port.Text)
+        ' Empty text, or pasted text that is no number, gives port 0.
+        My.Settings.SMTP_Port = Val(txtSMTP_Port.Text)
         My.Settings.SMTP_Authentication = chkSMTPAuthenticationRequired.Checked
         My.Settings.EnableSSL = chkEnableSSL.Checked
         My.Settings.SMTP_Username = txtSMTP_Username.Text
@@ -340,11 +339,11 @@ Public Class frmOpzioni
         Dim Destinazione As String = Directory & IO.Path.DirectorySeparatorChar & IO.Path.GetFileName(Sorgente)                                                    ' Definizione del file da copiare nella directory di lavoro
         ' File.Copy throws when source and destination are the same file, so choosing the logo
         ' already in place skips the copy. With overwrite True, a file of the same name in that
-        ' folder is replaced.
+        ' folder is replaced: the logos shown are read into memory, so none holds that file open.
         If Sorgente <> Destinazione Then IO.File.Copy(Sorgente, Destinazione, True)                                                     ' Copia del file scelto all'interno della directory di lavoro
         My.Settings.DirLogo = Destinazione
         My.Settings.Save()
-        PicLogo.Image = Image.FromFile(My.Settings.DirLogo.Replace("\"c, IO.Path.DirectorySeparatorChar))                                                                             ' Immagine percorso completo
+        PicLogo.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(My.Settings.DirLogo.Replace("\"c, IO.Path.DirectorySeparatorChar))))                                                                             ' Immagine percorso completo
     End Sub
 
     Function RichiestaNomeFileBmpArchivio() As String

@@ -230,9 +230,8 @@ Public Class frmRubrica
             RstDialog = TmpDialog.ShowDialog
             ' vbOK has the value 1, the same as DialogResult.OK.
             If RstDialog = vbOK Then
-                ' The full path of the chosen file is stored, not just its folder, and the next
-                ' dialog opens from it.
-                My.Settings.DirectorySalva = TmpDialog.FileName
+                ' The folder of the chosen file is stored, and the next dialog opens in it.
+                My.Settings.DirectorySalva = IO.Path.GetDirectoryName(TmpDialog.FileName)
                 My.Settings.Save()
                 TmpStream = TmpDialog.OpenFile
                 If Not TmpStream Is Nothing Then
@@ -241,17 +240,18 @@ Public Class frmRubrica
                     ' on this layout.
                     FileWriter.WriteLine(ResourcesLang(181))
                     FileWriter.WriteLine(ResourcesLang(192) & "," & ResourcesLang(193) & "," & ResourcesLang(202) & "," & ResourcesLang(194) & "," & "CAP," & ResourcesLang(195) & "," & ResourcesLang(196) & "," & "Email")
+                    ' A field holding a comma or a quote is written between quotes, with its
+                    ' quotes doubled, so each contact stays exactly 8 comma-separated fields.
+                    Dim Campo = Function(Testo As String) If(Testo.Contains(",") OrElse Testo.Contains(""""), """" & Testo.Replace("""", """""") & """", Testo)
                     For Loop1 = 0 To RubricaClienti.Count - 1
-                        ' Fields are joined with bare commas and nothing is quoted, so each
-                        ' contact becomes exactly 8 comma-separated fields.
-                        FileWriter.WriteLine(RubricaClienti(Loop1).Nome & "," &
-                                             RubricaClienti(Loop1).Cognome & "," &
-                                             RubricaClienti(Loop1).CodiceFiscale & "," &
-                                             RubricaClienti(Loop1).Indirizzo & "," &
-                                             RubricaClienti(Loop1).CAP & "," &
-                                             RubricaClienti(Loop1).Citta & "," &
-                                             RubricaClienti(Loop1).Telefono & "," &
-                                             RubricaClienti(Loop1).Email)
+                        FileWriter.WriteLine(Campo(RubricaClienti(Loop1).Nome) & "," &
+                                             Campo(RubricaClienti(Loop1).Cognome) & "," &
+                                             Campo(RubricaClienti(Loop1).CodiceFiscale) & "," &
+                                             Campo(RubricaClienti(Loop1).Indirizzo) & "," &
+                                             Campo(RubricaClienti(Loop1).CAP) & "," &
+                                             Campo(RubricaClienti(Loop1).Citta) & "," &
+                                             Campo(RubricaClienti(Loop1).Telefono) & "," &
+                                             Campo(RubricaClienti(Loop1).Email))
                     Next Loop1
                     FileWriter.Close()
                     FileWriter = Nothing
@@ -292,15 +292,17 @@ Public Class frmRubrica
 
             If OpenFile.ShowDialog() <> DialogResult.OK Then Exit Sub
 
-            My.Settings.DirectorySalva = OpenFile.FileName
+            My.Settings.DirectorySalva = IO.Path.GetDirectoryName(OpenFile.FileName)
             My.Settings.Save()
 
-            ' My.Settings.DirectorySalva now holds the full path of the chosen file, so this opens
-            ' that file.
-            TmpStreamRead = New System.IO.StreamReader(My.Settings.DirectorySalva, System.Text.Encoding.UTF8)
-            ' The book is replaced, not merged. If reading fails partway, the list keeps only the
-            ' rows read so far and SalvaRubrica is not reached.
+            TmpStreamRead = New System.IO.StreamReader(OpenFile.FileName, System.Text.Encoding.UTF8)
+            ' The book is replaced, not merged, so no utenza keeps a link to a contact of the old
+            ' one. If reading fails partway, the list keeps only the rows read so far and
+            ' SalvaRubrica is not reached.
             RubricaClienti.Clear()
+            For Utenza As Integer = 0 To 399
+                Cliente_Utenza(Utenza) = 0
+            Next
             Do While TmpStreamRead.EndOfStream <> True
                 TmpRowLetta = TmpStreamRead.ReadLine
                 ' Lines without a comma are ignored. The first line that has one is taken as the
@@ -310,9 +312,10 @@ Public Class frmRubrica
                         SaltaIntestazione = False
                         Continue Do
                     End If
-                    VoceComp = TmpRowLetta.Split(","c)     ' Nome,Cognome,Azienda,Indirizzo,CAP,Citta,Telefono,Email
-                    ' A line whose comma count gives other than 8 fields is silently dropped,
-                    ' including one where a field itself contains a comma.
+                    ' Nome,Cognome,Azienda,Indirizzo,CAP,Citta,Telefono,Email; a field between
+                    ' quotes, as the export writes one holding a comma, is read whole.
+                    VoceComp = (New FileIO.TextFieldParser(New IO.StringReader(TmpRowLetta)) With {.Delimiters = {","}, .HasFieldsEnclosedInQuotes = True, .TrimWhiteSpace = False}).ReadFields()
+                    ' A line that gives other than 8 fields is silently dropped.
                     If VoceComp.Length = 8 Then
                         RubricaClienti.Add(New StrutturaContatto)
                         RubricaClienti(RubricaClienti.Count - 1).Nome = VoceComp(0)

@@ -166,7 +166,7 @@ Public Class frmStatisticheApprov
     ''' <remarks></remarks>
     Private Sub CaricaGiorni()
         ' The month is passed 1-based. The day list below is sized by MaxDay.
-        FindMaxDay(cmbMese.SelectedIndex + 1)
+        FindMaxDay(cmbMese.SelectedIndex + 1, CInt(cmbAnno.Text))
 
         ' Carica la combobox dei giorni
         cmbIniDay.Items.Clear()
@@ -219,22 +219,22 @@ Public Class frmStatisticheApprov
     Public Sub VisualizzaPeriodo()
         If rbAnnule.Checked Then
             ' Dal 1° Gennaio al 31 Dicembre
-            DataIni = CType("01/01/" & cmbAnno.Text, Date)
-            DataFin = CType("31/12/" & cmbAnno.Text, Date)
+            DataIni = New Date(CInt(cmbAnno.Text), 1, 1)
+            DataFin = New Date(CInt(cmbAnno.Text), 12, 31)
             ' Id_Periodo_Sel is 0 for a year, 1 for a month, 2 for a week and 3 for a day.
             Id_Periodo_Sel = 0
         ElseIf rbMensile.Checked Then
             ' Dal primo giorno del mese al giorno finale dello stesso mese
             ' NB : Si Disegna a partire dal giorno 2
-            DataIni = CType("01/" & CStr(cmbMese.SelectedIndex + 1) & "/" & cmbAnno.Text, Date)
+            DataIni = New Date(CInt(cmbAnno.Text), cmbMese.SelectedIndex + 1, 1)
             ' Porta l'inizio all'ultimo giorno del mese precedetne 
             DataIni = DataIni.AddDays(-1)
             ' The end day is MaxDay from the last CaricaGiorni call. For example, March 2021 gives
             ' DataIni 28/02/2021 and DataFin 31/03/2021.
-            DataFin = CType(MaxDay.ToString & "/" & CStr(cmbMese.SelectedIndex + 1) & "/" & cmbAnno.Text, Date)
+            DataFin = New Date(CInt(cmbAnno.Text), cmbMese.SelectedIndex + 1, MaxDay)
             Id_Periodo_Sel = 1
         ElseIf rbSettimanale.Checked Then
-            DataIni = CType(cmbIniDay.Text & "/" & (cmbMese.SelectedIndex + 1).ToString("00") & "/" & cmbAnno.Text, Date)
+            DataIni = New Date(CInt(cmbAnno.Text), cmbMese.SelectedIndex + 1, CInt(cmbIniDay.Text))
             ' Porta l'inizio ad un giorno precedente
             DataIni = DataIni.AddDays(-1)
             ' DataIni is already one day before the start, so adding 7 covers 7 days inclusive.
@@ -243,7 +243,7 @@ Public Class frmStatisticheApprov
             Id_Periodo_Sel = 2
         Else
             ' Un giorno preciso
-            DataIni = CType(cmbIniDay.Text & "/" & (cmbMese.SelectedIndex + 1).ToString("00") & "/" & cmbAnno.Text, Date)
+            DataIni = New Date(CInt(cmbAnno.Text), cmbMese.SelectedIndex + 1, CInt(cmbIniDay.Text))
             ' DataFin is the chosen day and DataIni becomes the day before it.
             DataFin = DataIni
             ' Porta l'inizio ad un giorno precedente

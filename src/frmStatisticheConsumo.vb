@@ -162,7 +162,7 @@ Public Class frmStatisticheConsumo
     Private Sub CaricaGiorni()
 
         ' Identifica il Numero di Giorni che hanno i Mesi agli Anni presentemente selezionati
-        FindMaxDay(cmbMese.SelectedIndex + 1)
+        FindMaxDay(cmbMese.SelectedIndex + 1, CInt(cmbAnno.Text))
 
         ' Carica i Giorni negli appositi DropDown
         cmbIniDay.Items.Clear()
@@ -214,26 +214,23 @@ Public Class frmStatisticheConsumo
         ' Calcola le Date di Inizio e Fine in base alla scelta effettuata
         If rbAnnule.Checked Then
 
-            ' The string is built day first, so CDate reads it correctly only where the current
-            ' culture writes dates day first.
-            DataIni = CDate("01/01/" & cmbAnno.Text)
-            DataFin = CDate("31/12/" & cmbAnno.Text)
+            DataIni = New Date(CInt(cmbAnno.Text), 1, 1)
+            DataFin = New Date(CInt(cmbAnno.Text), 12, 31)
 
             ' Aggiorna Flag
             Id_Periodo_Sel = 0
 
         ElseIf rbMensile.Checked Then
 
-            DataIni = CDate("01/" & (cmbMese.SelectedIndex + 1) & "/" & cmbAnno.Text)
-            ' Example: March 2018 gives "31/3/2018"; the month is not zero-padded.
-            DataFin = CDate(MaxDay.ToString & "/" & (cmbMese.SelectedIndex + 1) & "/" & cmbAnno.Text)
+            DataIni = New Date(CInt(cmbAnno.Text), cmbMese.SelectedIndex + 1, 1)
+            DataFin = New Date(CInt(cmbAnno.Text), cmbMese.SelectedIndex + 1, MaxDay)
 
             ' Aggiorna Flag
             Id_Periodo_Sel = 1
 
         ElseIf rbSettimanale.Checked Then
 
-            DataIni = CDate(cmbIniDay.Text & "/" & (cmbMese.SelectedIndex + 1).ToString("00") & "/" & cmbAnno.Text)
+            DataIni = New Date(CInt(cmbAnno.Text), cmbMese.SelectedIndex + 1, CInt(cmbIniDay.Text))
             ' Seven days inclusive; the range may run past the month or year, e.g. 28/12/2018 to
             ' 03/01/2019.
             DataFin = DataIni.AddDays(6)
@@ -243,7 +240,7 @@ Public Class frmStatisticheConsumo
 
         Else
 
-            DataIni = CDate(cmbIniDay.Text & "/" & (cmbMese.SelectedIndex + 1).ToString("00") & "/" & cmbAnno.Text)
+            DataIni = New Date(CInt(cmbAnno.Text), cmbMese.SelectedIndex + 1, CInt(cmbIniDay.Text))
             DataFin = DataIni
 
             ' Aggiorna Flag

@@ -3,7 +3,7 @@ Imports System.IO
 ''' <summary>The jobs that talk to the plant's device, over TCP to the device stand-in.</summary>
 Public Class DeviceTests
 
-    Private Shared Sub Download(ByVal main As MDIMain, ByVal cancella As Boolean)
+    Private Shared Function Download(ByVal main As MDIMain, ByVal cancella As Boolean) As Dialogs
         Dim d As New Dialogs(Sub(f)
                                  If Dialogs.IsMessageBox(f) AndAlso Dialogs.MessageOf(f) = ResourcesLang(221) Then
                                      f.DialogResult = If(cancella, DialogResult.Yes, DialogResult.No)
@@ -11,7 +11,8 @@ Public Class DeviceTests
                              End Sub)
         main.btnScarica.PerformClick()
         d.Dispose()
-    End Sub
+        Return d
+    End Function
 
     <Fact>
     Public Sub DownloadWritesTheArchiveAndEraseEmptiesTheDevice()
@@ -43,6 +44,48 @@ Public Class DeviceTests
     End Sub
 
     <Fact>
+    Public Sub ADownloadReadsOnAfterThreeRefusedRepliesInARow()
+        Dim refused As Integer = 0
+        Using device As New DeviceStandIn(), link As New RefusingLink(device, Function(f) f.Contains("00q") AndAlso Threading.Interlocked.Increment(refused) <= 3)
+            If Directory.Exists(ArchivePath()) Then Directory.Delete(ArchivePath(), True)
+            Dim main As MDIMain = Start(0)
+            Try
+                ' The refused replies take the first day's header: the download goes on with the next day.
+                Assert.Equal("Scarica Dati | Operazione completata", Download(main, False).Messages.Last())
+                Assert.False(File.Exists(ArchivePath("Totals", "2026", "11_29.csv")))
+                Assert.True(File.Exists(ArchivePath("Totals", "2026", "11_30.csv")))
+            Finally
+                main.Close()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AReadingTheDeviceRefusesIsReportedAndGivesFalse()
+        Dim words As String = Nothing
+        Using device As New DeviceStandIn(), link As New RefusingLink(device, Function(f) f.StartsWith(ChrW(2) & "00d") AndAlso f.Substring(8, 2) = words)
+            Dim main As MDIMain = Start(0)
+            InizializzaSerRem(String.Empty)
+            Dim d As New Dialogs(Sub(f) Return)
+            Dim results As New List(Of Boolean)
+            Try
+                ' The sixteen words of credits, energies and costs, then the four of the powers.
+                words = "10"
+                results.AddRange({Read_Costs(0), Read_Credit(0), Read_All(0)})
+                words = "04"
+                results.AddRange({Read_All(0), Read_All_VarExt(0)})
+            Finally
+                d.Dispose()
+                ChiudiSerRem()
+                main.Close()
+            End Try
+            Assert.Equal({False, False, False, False, False}, results)
+            Assert.Equal(4, d.Messages.Count)
+            Assert.All(d.Messages, Sub(m) Assert.EndsWith("Errore di comunicazione [D]", m))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CostsAndCreditAreReadSentAndSummed()
         Dim seen As New List(Of String)
         Using New DeviceStandIn()
@@ -55,6 +98,9 @@ Public Class DeviceTests
                                           c.txtFascia1.Text = "0,3"
                                           c.btnInviaCosti.PerformClick()
                                           seen.Add(c.txtFascia1Letta.Text)
+                                          ' Text that is no number, as a paste can bring, becomes 0.
+                                          c.txtCreditoAcq.Text = "dieci"
+                                          seen.Add(c.txtCreditoAcq.Text)
                                           c.txtCreditoAcq.Text = "10"
                                           c.btnInviaCredito.PerformClick()
                                           seen.Add(c.lblValCreditoAttuale.Text)
@@ -70,7 +116,7 @@ Public Class DeviceTests
                                   End Sub)
                     main.btnCostiCredito.PerformClick()
                 End Using
-                Assert.Equal({"25,5 0,25", "0,3", "35,5", "12", "35,5 12 40,75 5,1"}, seen)
+                Assert.Equal({"25,5 0,25", "0,3", "0", "35,5", "12", "35,5 12 40,75 5,1"}, seen)
             Finally
                 main.Close()
                 Id_Utenza = 0
@@ -99,6 +145,64 @@ Public Class DeviceTests
                 main.Close()
                 Admin_User = 0
                 Id_Utenza = 0
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheCustomerDialogReadsAnUtenzaOfAMeterWithTwo()
+        Settings.Impianto_NumCEMC02 = 2
+        Settings.Impianto_NumCEMC04 = 0
+        Settings.Save()
+        Dim seen As String = Nothing, read As String = Nothing
+        Using New DeviceStandIn()
+            Dim main As MDIMain = Start(0)
+            Try
+                ' Utenza n.004 is the second utenza of the second meter.
+                main.TreeViewImpianto.SelectedNode = main.TreeViewImpianto.Nodes(1).Nodes(1)
+                Dim d As New Dialogs(Sub(f)
+                                         Dim c As frmClienteUtenza = TryCast(f, frmClienteUtenza)
+                                         If c Is Nothing Then Return
+                                         seen = c.lblValCredit.Text
+                                         read = ElencoContatori(1).ElencoUtenze(1).Credito & " Euro"
+                                         c.btnOK.PerformClick()
+                                     End Sub)
+                GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.TreeViewImpianto, {EventArgs.Empty})
+                d.Dispose()
+                Assert.Empty(d.Messages)
+                Assert.Equal(read, seen)
+            Finally
+                main.Close()
+                Id_Utenza = 0
+                Settings.Impianto_NumCEMC02 = 0
+                Settings.Impianto_NumCEMC04 = 1
+                Settings.Save()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MaintenanceReadsEachUtenzaAtItsOwnAddressAfterARefusedOne()
+        Settings.Impianto_NumCEMC04 = 2
+        Settings.Save()
+        Dim seen As String = Nothing
+        Using device As New DeviceStandIn(), link As New RefusingLink(device, Function(f) f.StartsWith(ChrW(2) & "00d03E8"))
+            Dim main As MDIMain = Start(0)
+            Try
+                ' The first meter's reading ends at its refused first utenza; the second meter's start at 1004.
+                Using New Dialogs(Sub(f)
+                                      Dim m As frmManutenzione = TryCast(f, frmManutenzione)
+                                      If m Is Nothing Then Return
+                                      seen = m.lblNextMan.Text
+                                      m.Close()
+                                  End Sub)
+                    Forms.frmManutenzione.ShowDialog()
+                End Using
+                Assert.EndsWith("[Utenza n.004]", seen)
+            Finally
+                main.Close()
+                Settings.Impianto_NumCEMC04 = 1
+                Settings.Save()
             End Try
         End Using
     End Sub

@@ -69,9 +69,18 @@ Friend NotInheritable Class Dialogs
             Answered.Add(f)
             ' The same window shown again at once, before a tick sees it hidden, is answered again.
             AddHandler f.VisibleChanged, Sub(o, a) If Not CType(o, Form).Visible Then Answered.Remove(CType(o, Form))
-            ' Run outside the tick, so that the timer answers the windows this one opens.
+            ' Run outside the tick, so that the timer answers the windows this one opens. What the
+            ' window's code throws is kept as a message and closes it, so that the test fails and
+            ' does not wait.
             Dim form As Form = f
-            f.BeginInvoke(New MethodInvoker(Sub() Answer(form)))
+            f.BeginInvoke(New MethodInvoker(Sub()
+                                                Try
+                                                    Answer(form)
+                                                Catch ex As Exception
+                                                    Messages.Add("Exception | " & ex.Message)
+                                                    form.Close()
+                                                End Try
+                                            End Sub))
         Next
     End Sub
 

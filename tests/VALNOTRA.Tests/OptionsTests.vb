@@ -24,6 +24,8 @@ Public Class OptionsTests
                               o.cmbTemaProgramma.SelectedIndex = 2
                               o.rbRemoto.Checked = True
                               o.txtSMTP_Server.Text = "smtp.example.com"
+                              ' A port field left empty saves 0 with the rest.
+                              o.txtSMTP_Port.Text = String.Empty
                               o.btnOK.PerformClick()
                           End Sub)
             Assert.Equal(ComponentFactory.Krypton.Toolkit.PaletteModeManager.Office2010Black, main.VALNOTRA_Manager.GlobalPaletteMode)
@@ -33,8 +35,10 @@ Public Class OptionsTests
             Assert.Equal(2, Settings.Tema)
             Assert.False(Settings.Ser_Rem)
             Assert.Equal("smtp.example.com", Settings.SMTP_Server)
+            Assert.Equal(0, Settings.SMTP_Port)
         Finally
             main.Close()
+            Settings.SMTP_Port = 25
             Settings.Tema = 0
             Settings.Ser_Rem = True
             Settings.Save()
@@ -143,26 +147,32 @@ Public Class OptionsTests
         Next
         Using device As New DeviceStandIn()
             Dim main As MDIMain = Start(0)
+            Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
             Try
                 WriteArchive()
                 WriteDay(0, Today.AddDays(-7), 10, 20, 30, 40.5)
-                Dim d As Dialogs = Options(main, Sub(o)
-                                                     o.txtFTP_Server.Text = "127.0.0.1:" & port
-                                                     o.btnDatiFTP.PerformClick()
-                                                     o.btnAnnulla.PerformClick()
-                                                 End Sub)
-                Assert.Equal("Scarica Dati | Operazione completata", d.Messages.Last())
-                Dim week As String() = File.ReadAllLines(Path.Combine(root, "web", "pluginAppObj_14338", "cem04_1_week.csv"))
-                Assert.Equal("Day,Fascia Oraria 1,Fascia Oraria 2,Fascia Oraria 3,Fascia Oraria 4", week(0))
-                Assert.Equal(Today.AddDays(-7).ToShortDateString() & ",10,20,30,40.5", week(1))
-                Assert.Equal(8, week.Length)
-                Assert.Equal(File.ReadAllLines(Path.Combine(root, "web", "pluginAppObj_14338", "cem04_1_week.csv")),
-                             File.ReadAllLines(Path.Combine(root, "web", "en", "pluginAppObj_13427", "cem04_1_week.csv")))
-                FindMaxDay(Today.Month)
-                Assert.Equal(MaxDay + 1, File.ReadAllLines(Path.Combine(root, "web", "en", "pluginAppObj_13737", "cem04_4_month.csv")).Length)
-                Assert.Equal({"Day,Credit,Power,Energy", Today.ToShortDateString() & ",12 Euro,850 W,210.25 kWh"},
-                             File.ReadAllLines(Path.Combine(root, "web", "pluginAppObj_14440", "cem04_2_dati.csv")))
+                ' A machine that writes the month first uploads the same days.
+                For Each name As String In {"it-IT", "en-US"}
+                    Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(name)
+                    Dim d As Dialogs = Options(main, Sub(o)
+                                                         o.txtFTP_Server.Text = "127.0.0.1:" & port
+                                                         o.btnDatiFTP.PerformClick()
+                                                         o.btnAnnulla.PerformClick()
+                                                     End Sub)
+                    Assert.Equal("Scarica Dati | Operazione completata", d.Messages.Last())
+                    Dim week As String() = File.ReadAllLines(Path.Combine(root, "web", "pluginAppObj_14338", "cem04_1_week.csv"))
+                    Assert.Equal("Day,Fascia Oraria 1,Fascia Oraria 2,Fascia Oraria 3,Fascia Oraria 4", week(0))
+                    Assert.Equal(Today.AddDays(-7).ToShortDateString() & ",10,20,30,40.5", week(1))
+                    Assert.Equal(8, week.Length)
+                    Assert.Equal(File.ReadAllLines(Path.Combine(root, "web", "pluginAppObj_14338", "cem04_1_week.csv")),
+                                 File.ReadAllLines(Path.Combine(root, "web", "en", "pluginAppObj_13427", "cem04_1_week.csv")))
+                    FindMaxDay(Today.Month, Today.Year)
+                    Assert.Equal(MaxDay + 1, File.ReadAllLines(Path.Combine(root, "web", "en", "pluginAppObj_13737", "cem04_4_month.csv")).Length)
+                    Assert.Equal({"Day,Credit,Power,Energy", Today.ToShortDateString() & ",12 Euro,850 W,210.25 kWh"},
+                                 File.ReadAllLines(Path.Combine(root, "web", "pluginAppObj_14440", "cem04_2_dati.csv")))
+                Next
             Finally
+                Threading.Thread.CurrentThread.CurrentCulture = culture
                 main.Close()
                 If Not server.HasExited Then server.Kill()
                 Settings.FTP_Server = String.Empty

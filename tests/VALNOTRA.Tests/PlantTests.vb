@@ -88,9 +88,9 @@ Public Class PlantTests
         Dim import As String = Path.Combine(Application.StartupPath, "import.csv")
         File.Delete(export)
         File.WriteAllLines(import, {"Rubrica", "Nome,Cognome,CF,Indirizzo,CAP,Citta,Telefono,Email",
-                                    "Anna,Bianchi,BNCNNA,Via Po 1,10100,Torino,011,anna@example.com", "Riga,corta"})
+                                    "Anna,Bianchi,BNCNNA,""Via Po, 1"",10100,Torino,011,anna@example.com", "Riga,corta"})
         Dim contacts As New Queue(Of String())({New String() {"Mario", "Rossi", "RSSMRA", "Via Roma 1", "00100", "Roma", "06", "mario@example.com"},
-                                                New String() {"Luigi", "Verdi", "VRDLGU", "Via Po 2", "10100", "Torino", "011", "luigi@example.com"}})
+                                                New String() {"Luigi", "Verdi", "VRDLGU", "Via Po, 2", "10100", "Torino", "011", "luigi@example.com"}})
         Dim seen As New List(Of String)
         Try
             RubricaClienti.Clear()
@@ -107,9 +107,11 @@ Public Class PlantTests
                                       r.dgvRubrica.CurrentCell = r.dgvRubrica(1, 0)
                                       r.btnDelContatto.PerformClick()
                                       seen.Add(RubricaClienti.Count & " " & RubricaClienti(0).Nome & " " & Cliente_Utenza(1))
+                                      ' An import replaces the book, so no utenza keeps a link to a contact of the old one.
+                                      Cliente_Utenza(1) = 1
                                       r.btnEsportaRubrica.PerformClick()
                                       r.btnImportaRubrica.PerformClick()
-                                      seen.Add(String.Join(" ", RubricaClienti.Select(Function(c) c.Nome)))
+                                      seen.Add(String.Join(" ", RubricaClienti.Select(Function(c) c.Nome)) & " " & Cliente_Utenza(1))
                                       r.btnAnnulla.PerformClick()
                                   ElseIf TypeOf f Is frmContatto Then
                                       Dim c As frmContatto = CType(f, frmContatto)
@@ -127,11 +129,12 @@ Public Class PlantTests
                               End Sub)
                 main.btnRubricaClienti.PerformClick()
             End Using
-            Assert.Equal({"Mario/Milano Luigi/Torino", "1 Luigi 0", "Anna"}, seen)
+            Assert.Equal({"Mario/Milano Luigi/Torino", "1 Luigi 0", "Anna 0"}, seen)
             Assert.Equal({"Rubrica Clienti", "Nome,Cognome,Codice Fiscale,Indirizzo,CAP,Città,Telefono,Email",
-                          "Luigi,Verdi,VRDLGU,Via Po 2,10100,Torino,011,luigi@example.com"}, File.ReadAllLines(export))
+                          "Luigi,Verdi,VRDLGU,""Via Po, 2"",10100,Torino,011,luigi@example.com"}, File.ReadAllLines(export))
             CaricaRubrica()
             Assert.Equal("Bianchi", RubricaClienti.Single().Cognome)
+            Assert.Equal("Via Po, 1", RubricaClienti.Single().Indirizzo)
         Finally
             main.Close()
         End Try

@@ -152,3 +152,57 @@ Friend NotInheritable Class ModemStandIn
         Modem.WaitForExit()
     End Sub
 End Class
+
+''' <summary>
+''' Stands between the program and the device stand-in, on a port of its own chosen in F10: it hands
+''' each frame on and the reply back, but answers NACK, as the device does to a frame it cannot take,
+''' to the frames that refuse picks.
+''' </summary>
+Friend NotInheritable Class RefusingLink
+    Implements IDisposable
+
+    Private ReadOnly Listener As New TcpListener(IPAddress.Loopback, 0)
+    Private ReadOnly Refuse As Func(Of String, Boolean)
+    Private ReadOnly DevicePort As Integer
+
+    Public Sub New(ByVal device As DeviceStandIn, ByVal refuse As Func(Of String, Boolean))
+        Me.Refuse = refuse
+        DevicePort = device.Port
+        Listener.Start()
+        Listener.BeginAcceptTcpClient(AddressOf Serve, Nothing)
+        Settings.IP_Port = CType(Listener.LocalEndpoint, IPEndPoint).Port.ToString()
+        Settings.Save()
+    End Sub
+
+    Private Sub Serve(ByVal accepted As IAsyncResult)
+        Try
+            Dim program As NetworkStream = Listener.EndAcceptTcpClient(accepted).GetStream()
+            Listener.BeginAcceptTcpClient(AddressOf Serve, Nothing)
+            Using device As New TcpClient("127.0.0.1", DevicePort)
+                Dim frame As String = String.Empty
+                Do
+                    Dim b As Integer = program.ReadByte()
+                    If b < 0 Then Exit Do
+                    frame &= ChrW(b)
+                    If b <> 3 Then Continue Do
+                    If Refuse(frame) Then
+                        program.Write(New Byte() {&HF, 3}, 0, 2)
+                    Else
+                        device.GetStream().Write(Text.Encoding.ASCII.GetBytes(frame), 0, frame.Length)
+                        Do
+                            b = device.GetStream().ReadByte()
+                            program.WriteByte(CByte(b))
+                        Loop Until b = 3
+                    End If
+                    frame = String.Empty
+                Loop
+            End Using
+        Catch ex As Exception
+            ' The link was closed, or one side hung up.
+        End Try
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Listener.Stop()
+    End Sub
+End Class
