@@ -14,11 +14,11 @@ Module Funzioni_Programma
     Public Sub AggiornaLingua()
         Dim FilePath As String
         Select Case My.Settings.LinguaPC
-            Case 0 'Italiano
+            Case IDLINGUA.ITALIANO
                 FilePath = WorkDirectory & "\Languages\" & "Italiano.txt"
-            Case 1 'Inglese
+            Case IDLINGUA.INGLESE
                 FilePath = WorkDirectory & "\Languages\" & "Inglese.txt"
-            Case 2 'Polacco
+            Case IDLINGUA.POLACCO
                 FilePath = WorkDirectory & "\Languages\" & "Polacco.txt"
             Case Else
                 FilePath = WorkDirectory & "\Languages\" & "Tedesco.txt"
@@ -46,20 +46,20 @@ Module Funzioni_Programma
             End While
             With MDIMain
                 Select Case My.Settings.LinguaPC
-                    Case 0 'Italiano
+                    Case IDLINGUA.ITALIANO
                         .tssLinguaPC.Image = My.Resources.Italiano32
                         .tssLinguaPC.Text = ResourcesLang(0)
-                    Case 1 'Inglese
+                    Case IDLINGUA.INGLESE
                         .tssLinguaPC.Image = My.Resources.Inglese32
                         .tssLinguaPC.Text = ResourcesLang(1)
-                    Case 2 'Polacco
+                    Case IDLINGUA.POLACCO
                         .tssLinguaPC.Image = My.Resources.Polacco32
                         .tssLinguaPC.Text = ResourcesLang(2)
-                    Case 3 'Tedesco
+                    Case IDLINGUA.TEDESCO
                         .tssLinguaPC.Image = My.Resources.Tedesco32
                         .tssLinguaPC.Text = ResourcesLang(3)
                 End Select
-                .Text = "SoftwareEnergyManager : " & ResourcesLang(22)
+                .Text = NOME_PROGETTO & " : " & ResourcesLang(22)
                 .btnConfigImpianto.Text = ResourcesLang(5) & " [ F1 ]"
                 .btnAreaRiservata.Text = ResourcesLang(99) & " [ F2 ]"
                 .btnRubricaClienti.Text = ResourcesLang(181) & " [ F3 ]"
@@ -90,30 +90,30 @@ Module Funzioni_Programma
     End Sub
     Public Sub AggiornaTemaSelezionato()
         Select Case My.Settings.Tema
-            Case 0 'Office Blue
+            Case TEMI.BLUE
                 MDIMain.VALNOTRA_Manager.GlobalPaletteMode = ComponentFactory.Krypton.Toolkit.PaletteModeManager.Office2010Blue
-                UpdateCollapsedSizing(True, False, False, False, False, False, False, False, 0)
-            Case 2 'Office Black
+                UpdateCollapsedSizing(True, False, False, False, False, False, False, False, TEMI.BLUE)
+            Case TEMI.BLACK
                 MDIMain.VALNOTRA_Manager.GlobalPaletteMode = ComponentFactory.Krypton.Toolkit.PaletteModeManager.Office2010Black
-                UpdateCollapsedSizing(False, False, True, False, False, False, False, False, 2)
-            Case 3 'Orange
+                UpdateCollapsedSizing(False, False, True, False, False, False, False, False, TEMI.BLACK)
+            Case TEMI.SPARKLEORANGE
                 MDIMain.VALNOTRA_Manager.GlobalPaletteMode = ComponentFactory.Krypton.Toolkit.PaletteModeManager.SparkleOrange
-                UpdateCollapsedSizing(False, False, False, True, False, False, False, False, 3)
-            Case 4 'Purple
+                UpdateCollapsedSizing(False, False, False, True, False, False, False, False, TEMI.SPARKLEORANGE)
+            Case TEMI.SPARKLEPURPLE
                 MDIMain.VALNOTRA_Manager.GlobalPaletteMode = ComponentFactory.Krypton.Toolkit.PaletteModeManager.SparklePurple
-                UpdateCollapsedSizing(False, False, False, False, True, False, False, False, 4)
-            Case 5 'Blue
+                UpdateCollapsedSizing(False, False, False, False, True, False, False, False, TEMI.SPARKLEPURPLE)
+            Case TEMI.SPARKLEBLUE
                 MDIMain.VALNOTRA_Manager.GlobalPaletteMode = ComponentFactory.Krypton.Toolkit.PaletteModeManager.SparkleBlue
-                UpdateCollapsedSizing(False, False, False, False, False, True, False, False, 5)
-            Case 6 'Professional System
+                UpdateCollapsedSizing(False, False, False, False, False, True, False, False, TEMI.SPARKLEBLUE)
+            Case TEMI.SYSTEM
                 MDIMain.VALNOTRA_Manager.GlobalPaletteMode = ComponentFactory.Krypton.Toolkit.PaletteModeManager.ProfessionalSystem
-                UpdateCollapsedSizing(False, False, False, False, False, False, True, False, 6)
-            Case 7
+                UpdateCollapsedSizing(False, False, False, False, False, False, True, False, TEMI.SYSTEM)
+            Case TEMI.PROFESSIONAL
                 MDIMain.VALNOTRA_Manager.GlobalPaletteMode = ComponentFactory.Krypton.Toolkit.PaletteModeManager.ProfessionalOffice2003
-                UpdateCollapsedSizing(False, False, False, False, False, False, False, True, 7)
+                UpdateCollapsedSizing(False, False, False, False, False, False, False, True, TEMI.PROFESSIONAL)
             Case Else
                 MDIMain.VALNOTRA_Manager.GlobalPaletteMode = ComponentFactory.Krypton.Toolkit.PaletteModeManager.Office2010Silver
-                UpdateCollapsedSizing(False, True, False, False, False, False, False, False, 1)
+                UpdateCollapsedSizing(False, True, False, False, False, False, False, False, TEMI.SILVER)
         End Select
     End Sub
     Public Sub UpdateCollapsedSizing(ByVal FlgOffice2010Blue As Boolean, ByVal FlgOffice2010Silver As Boolean, ByVal FlgOffice2010Black As Boolean, ByVal FlgpSarkleOrange As Boolean, ByVal FlgpSarklePurple As Boolean, ByVal FlgpSarkleBlue As Boolean, ByVal FlgProfessionalSystem As Boolean, ByVal FlgCustom As Boolean, ByVal IdTema As Integer)
@@ -266,19 +266,19 @@ Module Funzioni_Programma
                     .tssBaudRateOnline.Text = ResourcesLang(133)
                 End If
                 Select Case My.Settings.Tema
-                    Case 0
+                    Case TEMI.BLUE
                         .tssTema.Text = ResourcesLang(23) & " : " & ResourcesLang(24)
-                    Case 1
+                    Case TEMI.SILVER
                         .tssTema.Text = ResourcesLang(23) & " : " & ResourcesLang(25)
-                    Case 2
+                    Case TEMI.BLACK
                         .tssTema.Text = ResourcesLang(23) & " : " & ResourcesLang(26)
-                    Case 3
+                    Case TEMI.SPARKLEORANGE
                         .tssTema.Text = ResourcesLang(23) & " : " & ResourcesLang(27)
-                    Case 4
+                    Case TEMI.SPARKLEPURPLE
                         .tssTema.Text = ResourcesLang(23) & " : " & ResourcesLang(28)
-                    Case 5
+                    Case TEMI.SPARKLEBLUE
                         .tssTema.Text = ResourcesLang(23) & " : " & ResourcesLang(29)
-                    Case 6
+                    Case TEMI.SYSTEM
                         .tssTema.Text = ResourcesLang(23) & " : " & ResourcesLang(30)
                     Case Else
                         .tssTema.Text = ResourcesLang(23) & " : " & ResourcesLang(31)
@@ -469,22 +469,22 @@ Module Funzioni_Programma
                 QtaWord = "10"
             End If
             StrAddress = "00d" & Hex(Address).PadLeft(4, "0") & QtaWord
-            StrAddress = ChrW(2) & StrAddress & CalcolaCheck(StrAddress) & ChrW(3)
+            StrAddress = ChrW(STX) & StrAddress & CalcolaCheck(StrAddress) & ChrW(ETX)
 
             If My.Settings.Ser_Rem = False Then
                 Dim bytes As Byte() = Encoding.ASCII.GetBytes(StrAddress)
                 ServerStream.Write(bytes, 0, bytes.Length)
                 ServerStream.Flush()
-                valueRead = AttesaStringaRemoto(ChrW(3), True, 10000, String.Empty)
+                valueRead = AttesaStringaRemoto(ChrW(ETX), True, 10000, String.Empty)
             Else
                 ComRS232.DiscardInBuffer()
                 ComRS232.ReadTimeout = If(FlgModemConnesso, 3000, 1000)
                 ComRS232.WriteTimeout = If(FlgModemConnesso, 3000, 1000)
                 ComRS232.Write(StrAddress)
-                valueRead = AttesaRS232Stringa(ChrW(3), True, If(FlgModemConnesso, 3000, 1500))
+                valueRead = AttesaRS232Stringa(ChrW(ETX), True, If(FlgModemConnesso, 3000, 1500))
             End If
 
-            Dim Posizione As Integer = valueRead.IndexOf(Convert.ToChar(2))
+            Dim Posizione As Integer = valueRead.IndexOf(Convert.ToChar(STX))
             If Posizione < 0 Then
                 valueRead = "Read Error"
             ElseIf Dimension = "WORD_WIDE" Then
@@ -561,22 +561,22 @@ Module Funzioni_Programma
             If QtaWord = 16 Then
                 valueStr = valueStr.Substring(12, 4) & valueStr.Substring(8, 4) & valueStr.Substring(4, 4) & valueStr.Substring(0, 4)
             End If
-            StrAddress = "00D" & Hex(Address).PadLeft(4, "0") & valueStr & ChrW(4)
-            StrAddress = ChrW(2) & StrAddress & CalcolaCheck(StrAddress) & ChrW(3)
+            StrAddress = "00D" & Hex(Address).PadLeft(4, "0") & valueStr & ChrW(EOT)
+            StrAddress = ChrW(STX) & StrAddress & CalcolaCheck(StrAddress) & ChrW(ETX)
             Dim ReadString As String
             If My.Settings.Ser_Rem = False Then
                 Dim bytes As Byte() = Encoding.ASCII.GetBytes(StrAddress)
                 ServerStream.Write(bytes, 0, bytes.Length)
                 ServerStream.Flush()
-                ReadString = AttesaStringaRemoto(ChrW(3), True, 10000, String.Empty)
+                ReadString = AttesaStringaRemoto(ChrW(ETX), True, 10000, String.Empty)
             Else
                 ComRS232.DiscardInBuffer()
                 ComRS232.ReadTimeout = 1000
                 ComRS232.Write(StrAddress)
-                ReadString = AttesaRS232Stringa(ChrW(3), True, 1500)
+                ReadString = AttesaRS232Stringa(ChrW(ETX), True, 1500)
             End If
 
-            ReadString = If(ReadString.Contains(ChrW(6)), "Write OK", "Write Error")
+            ReadString = If(ReadString.Contains(ChrW(ACK)), "Write OK", "Write Error")
             Return ReadString
         Catch ex As Exception
             Return "Write Error"
@@ -588,14 +588,14 @@ Module Funzioni_Programma
             Dim bytes As Byte() = Encoding.ASCII.GetBytes(sTmp)
             ServerStream.Write(bytes, 0, bytes.Length)
             ServerStream.Flush()
-            ReadData = AttesaStringaRemoto(ChrW(3), True, 10000, String.Empty)
+            ReadData = AttesaStringaRemoto(ChrW(ETX), True, 10000, String.Empty)
         Else
             If Not ComRS232.IsOpen Then ComRS232.Open()
             ComRS232.DiscardInBuffer()
             ComRS232.ReadTimeout = If(FlgModemConnesso, 3000, 1000)
             ComRS232.WriteTimeout = If(FlgModemConnesso, 3000, 1000)
             ComRS232.Write(sTmp)
-            ReadData = AttesaRS232Stringa(ChrW(3), True, If(FlgModemConnesso, 3000, 1500))
+            ReadData = AttesaRS232Stringa(ChrW(ETX), True, If(FlgModemConnesso, 3000, 1500))
         End If
         Return ReadData
     End Function
@@ -687,13 +687,13 @@ Module Funzioni_Programma
         Dim RowFTP As String
         DataFin = Today.AddDays(-1)
         DataIni = DataFin.AddDays(-6)
-        Id_Periodo_Sel = 2
+        Id_Periodo_Sel = PERIODO_SEL.SETTIMANALE
         Clear_Y_Day_FTP()
         Id_Utenza = 0
         For IdCont As Integer = 0 To ElencoContatori.Count - 1 'indici dell'impianto
             For IdUten = 0 To ElencoContatori(IdCont).Num_Utenze - 1 'indici dell'impianto
                 RowFTP = CreateRowFTP(IdCont, IdUten, 7)
-                If SaveFileFTP(Id_Utenza, RowFTP, 0) = False Then
+                If SaveFileFTP(Id_Utenza, RowFTP, FTP_FILES.WEEK) = False Then
                     Id_Utenza = SaveIdUtenza
                     frmWait.Close()
                     MessageBox.Show(MsgError, ResourcesLang(4) & " [A]", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -706,13 +706,13 @@ Module Funzioni_Programma
         FindMaxDay(Today.Month, Today.Year)
         DataFin = New Date(Today.Year, Today.Month, MaxDay)
 
-        Id_Periodo_Sel = 1
+        Id_Periodo_Sel = PERIODO_SEL.MENSILE
         Clear_Y_Day_FTP()
         Id_Utenza = 0
         For IdCont As Integer = 0 To ElencoContatori.Count - 1 'indici dell'impianto
             For IdUten = 0 To ElencoContatori(IdCont).Num_Utenze - 1 'indici dell'impianto
                 RowFTP = CreateRowFTP(IdCont, IdUten, MaxDay)
-                If SaveFileFTP(Id_Utenza, RowFTP, 1) = False Then
+                If SaveFileFTP(Id_Utenza, RowFTP, FTP_FILES.MONTH) = False Then
                     Id_Utenza = SaveIdUtenza
                     frmWait.Close()
                     MessageBox.Show(MsgError, ResourcesLang(4) & " [B]", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -773,7 +773,7 @@ Module Funzioni_Programma
                 RowFTP &= " kWh" & vbCrLf
                 RowFTP = RowFTP.Replace(",", ".")
                 RowFTP = RowFTP.Replace(";", ",")
-                If SaveFileFTP(Id_Utenza, RowFTP, 2) = False Then
+                If SaveFileFTP(Id_Utenza, RowFTP, FTP_FILES.DATI) = False Then
                     Id_Utenza = SaveIdUtenza
                     frmWait.Close()
                     MessageBox.Show(MsgError, ResourcesLang(4) & " [D]", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -825,22 +825,22 @@ Module Funzioni_Programma
                 Dim TransferData As String = "ftp://" & My.Settings.FTP_Server
                 Dim Request As Net.FtpWebRequest
                 Dim Stream As Stream
-                If FtpFiles = 0 AndAlso FTPWeek_Utenza(u) Is Nothing Then
+                If FtpFiles = FTP_FILES.WEEK AndAlso FTPWeek_Utenza(u) Is Nothing Then
                     FTPWeek_Utenza(u) = ""
                 End If
-                If FtpFiles = 1 AndAlso FTPMonth_Utenza(u) Is Nothing Then
+                If FtpFiles = FTP_FILES.MONTH AndAlso FTPMonth_Utenza(u) Is Nothing Then
                     FTPMonth_Utenza(u) = ""
                 End If
-                If FtpFiles = 0 AndAlso FTPWeek_Utenza(u) = "" Then
+                If FtpFiles = FTP_FILES.WEEK AndAlso FTPWeek_Utenza(u) = "" Then
                     MsgError = "WEEK : User n." & (u + 1).ToString & " " & ResourcesLang(235)
                     Exit Do
-                ElseIf FtpFiles = 1 AndAlso FTPMonth_Utenza(u) = "" Then
+                ElseIf FtpFiles = FTP_FILES.MONTH AndAlso FTPMonth_Utenza(u) = "" Then
                     MsgError = "MONTH : User n." & (u + 1).ToString & " " & ResourcesLang(235)
                     Exit Do
                 End If
-                If FtpFiles = 0 Then
+                If FtpFiles = FTP_FILES.WEEK Then
                     TransferData &= FTPWeek_Utenza(u) & If(Not FTPWeek_Utenza(u).EndsWith("/"), "/", String.Empty) & "cem04_" & (u + 1).ToString & "_week.csv"
-                ElseIf FtpFiles = 1 Then
+                ElseIf FtpFiles = FTP_FILES.MONTH Then
                     TransferData &= FTPMonth_Utenza(u) & If(Not FTPMonth_Utenza(u).EndsWith("/"), "/", String.Empty) & "cem04_" & (u + 1).ToString & "_month.csv"
                 Else
                     TransferData &= FTPMonth_Utenza(u) & If(Not FTPMonth_Utenza(u).EndsWith("/"), "/", String.Empty) & "cem04_" & (u + 1).ToString & "_dati.csv"
@@ -883,23 +883,23 @@ Module Funzioni_Programma
                     TransferData = TransferData.Replace("web/plugin", "web/en/plugin")
                     Select Case u
                         Case 0
-                            If FtpFiles = 0 Then
+                            If FtpFiles = FTP_FILES.WEEK Then
                                 TransferData = TransferData.Replace("14338", "13427")
-                            ElseIf FtpFiles = 1 Then
+                            ElseIf FtpFiles = FTP_FILES.MONTH Then
                                 TransferData = TransferData.Replace("14339", "13426")
                             Else
                                 TransferData = TransferData.Replace("14340", "13429")
                             End If
                         Case 1
-                            If FtpFiles = 0 Then
+                            If FtpFiles = FTP_FILES.WEEK Then
                                 TransferData = TransferData.Replace("14442", "13535")
-                            ElseIf FtpFiles = 1 Then
+                            ElseIf FtpFiles = FTP_FILES.MONTH Then
                                 TransferData = TransferData.Replace("14444", "13537")
                             Else
                                 TransferData = TransferData.Replace("14440", "13530")
                             End If
                         Case 11
-                            If FtpFiles = 1 Then
+                            If FtpFiles = FTP_FILES.MONTH Then
                                 TransferData = TransferData.Replace("15445", "14537")
                             End If
                     End Select
@@ -941,19 +941,19 @@ Module Funzioni_Programma
         Try
             FilesTotal = String.Empty
             Totale_Orario = 0
-            If Id_Periodo_Sel = 0 Then
+            If Id_Periodo_Sel = PERIODO_SEL.ANNUALE Then
                 FilesTotal = WorkDirectory & "\Archive\Totals\" & (DataIni.Year.ToString.PadLeft(4, "0") & "\")
                 Files = Directory.GetFiles(FilesTotal)
                 For IdFile = 0 To Files.Count - 1
                     Somma_Totale(Files(IdFile))
                 Next
-            ElseIf Id_Periodo_Sel = 1 Then
+            ElseIf Id_Periodo_Sel = PERIODO_SEL.MENSILE Then
                 For IdDay As Integer = 1 To 31
                     FilesTotal = WorkDirectory & "\Archive\Totals\" & (DataIni.Year.ToString.PadLeft(4, "0") & "\")
                     FilesTotal &= (DataIni.Month.ToString.PadLeft(2, "0")) & "_" & IdDay.ToString.PadLeft(2, "0") & ".csv"
                     Somma_Totale(FilesTotal)
                 Next
-            ElseIf Id_Periodo_Sel = 2 Then
+            ElseIf Id_Periodo_Sel = PERIODO_SEL.SETTIMANALE Then
                 Dim CurrentDate As Date
                 For IdWeek As Integer = 0 To 6
                     CurrentDate = DataIni.AddDays(IdWeek)
@@ -987,7 +987,7 @@ Module Funzioni_Programma
     Public Function CalcolaConsumiFasce() As Boolean
         Try
             NomeFileUtenza = String.Empty
-            For Day As Integer = 0 To 31
+            For Day As Integer = 0 To MAX_PT_X_GRAFICI
                 X_Fascia_1(Day) = Day
                 X_Fascia_2(Day) = Day
                 X_Fascia_3(Day) = Day
@@ -997,7 +997,7 @@ Module Funzioni_Programma
                 Y_Fascia_3(Day) = 0
                 Y_Fascia_4(Day) = 0
             Next
-            If Id_Periodo_Sel = 0 Then
+            If Id_Periodo_Sel = PERIODO_SEL.ANNUALE Then
                 For mese As Integer = 1 To 12
                     NomeFileUtenza = WorkDirectory & "\Archive\Utenza_" & Id_Utenza.ToString.PadLeft(3, "0") & "\"
                     NomeFileUtenza &= DataIni.Year.ToString & "_" & mese.ToString.PadLeft(2, "0") & ".csv"
@@ -1047,10 +1047,10 @@ Module Funzioni_Programma
                     Dim Giorno As Date = Date.ParseExact(Valori(0), "dd / MM / yyyy", Globalization.CultureInfo.InvariantCulture)
                     If Giorno >= DataIni AndAlso Giorno <= DataFin Then dummy = True
                     If dummy Then
-                        If Id_Periodo_Sel <> 0 Then
+                        If Id_Periodo_Sel <> PERIODO_SEL.ANNUALE Then
                             'Memorizzo il giorno per le proiezioni in linea con il periodo estratto dal file
                             Dim MonthNew As Integer = Valori(0).Substring(0, 2)
-                            If MonthNew <> MonthSave OrElse Id_Periodo_Sel = 3 Then
+                            If MonthNew <> MonthSave OrElse Id_Periodo_Sel = PERIODO_SEL.GIORNALIERO Then
                                 If MonthSave <> -1 Then
                                     Y_Fascia_1(IdFascia) = Parziale_Fascia(0)
                                     Y_Fascia_2(IdFascia) = Parziale_Fascia(1)
@@ -1059,7 +1059,7 @@ Module Funzioni_Programma
                                     For IdZ As Integer = 0 To 3
                                         Parziale_Fascia(IdZ) = 0
                                     Next
-                                    If Id_Periodo_Sel <> 3 Then
+                                    If Id_Periodo_Sel <> PERIODO_SEL.GIORNALIERO Then
                                         IdFascia += +(MonthNew - MonthSave)
                                     Else
                                         IdFascia += +1
@@ -1074,7 +1074,7 @@ Module Funzioni_Programma
                             End If
                         End If
                         For IdFornit As Integer = 0 To 3
-                            If Id_Periodo_Sel <> 0 Then
+                            If Id_Periodo_Sel <> PERIODO_SEL.ANNUALE Then
                                 Parziale_Fascia(IdFornit) = FloatingPoint_To_Double(Valori(IdFornit + 1))
                             Else
                                 Dim F_Single As Double
@@ -1086,7 +1086,7 @@ Module Funzioni_Programma
                     End If
                 End If
             Next
-            If Id_Periodo_Sel <> 0 Then
+            If Id_Periodo_Sel <> PERIODO_SEL.ANNUALE Then
                 Y_Fascia_1(IdFascia) = Parziale_Fascia(0)
                 Y_Fascia_2(IdFascia) = Parziale_Fascia(1)
                 Y_Fascia_3(IdFascia) = Parziale_Fascia(2)
@@ -1097,7 +1097,7 @@ Module Funzioni_Programma
     Public Sub CalcolaPuntiGrafico(ByVal TmpX As Double, ByVal TmpY_Ini As Double, ByVal TmpY_Fin As Double)
         PtX = TmpX
         TmpY_Ini = If(TmpY_Ini > 1.0E+14 OrElse TmpY_Ini < 0, 0, TmpY_Ini)
-        If Id_Periodo_Sel = 0 Then
+        If Id_Periodo_Sel = PERIODO_SEL.ANNUALE Then
             PtY = Math.Round(TmpY_Ini, 2)
         Else
             TmpY_Fin = If(TmpY_Fin > 1.0E+14 OrElse TmpY_Fin < 0, 0, TmpY_Fin)
@@ -1107,7 +1107,7 @@ Module Funzioni_Programma
     End Sub
     Public Sub Carica_Valute()
         Try
-            Valute = IO.File.ReadAllLines(WorkDirectory & If(My.Settings.LinguaPC = 0, "\Valute_ITA.txt", "\Valute_ENG.txt"))
+            Valute = IO.File.ReadAllLines(WorkDirectory & If(My.Settings.LinguaPC = IDLINGUA.ITALIANO, "\Valute_ITA.txt", "\Valute_ENG.txt"))
         Catch ex As Exception
             MessageBox.Show(ex.Message, ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
             End
@@ -1182,13 +1182,13 @@ Module Funzioni_Programma
                 FileWriter.WriteLine("Contatto_" & Contatti & "_Email=" & Contatto.Email)
                 Contatti += +1
             Next
-            For Utenza As Integer = 0 To 399
+            For Utenza As Integer = 0 To MAX_NUM_UTENZE - 1
                 FileWriter.WriteLine("ClienteUtenza_" & Utenza.ToString.PadLeft(3, "0") & "=" & Cliente_Utenza(Utenza))
             Next
-            For Utenza As Integer = 0 To 399
+            For Utenza As Integer = 0 To MAX_NUM_UTENZE - 1
                 FileWriter.WriteLine("FTPWeekUtenza_" & Utenza.ToString.PadLeft(3, "0") & "=" & FTPWeek_Utenza(Utenza))
             Next
-            For Utenza As Integer = 0 To 399
+            For Utenza As Integer = 0 To MAX_NUM_UTENZE - 1
                 FileWriter.WriteLine("FTPMonthUtenza_" & Utenza.ToString.PadLeft(3, "0") & "=" & FTPMonth_Utenza(Utenza))
             Next
         Catch ex As Exception
@@ -1200,20 +1200,20 @@ Module Funzioni_Programma
     End Sub
     Public Function Read_Costs(ByVal Nodo As Integer) As Boolean
         Dim FlgOK As Boolean = True
-        If WriteAddress(154.ToString, "WORD_WIDE", ((Nodo \ 4) + 1)) = "Write Error" Then
+        If WriteAddress(E_METER_NODE.ToString, "WORD_WIDE", ((Nodo \ 4) + 1)) = "Write Error" Then
             MessageBox.Show(ResourcesLang(69) & " [A]", ResourcesLang(233) & " : " & ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
             FlgOK = False
         End If
         If FlgOK Then
             Threading.Thread.Sleep(ATTESA)
-            If WriteAddress(157.ToString, "WORD_WIDE", 832) = "Write Error" Then
+            If WriteAddress(E_METER_D_ADDR.ToString, "WORD_WIDE", DATA_METER_D_ADDR) = "Write Error" Then
                 MessageBox.Show(ResourcesLang(69) & " [B]", ResourcesLang(233) & " : " & ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 FlgOK = False
             End If
         End If
         If FlgOK Then
             Threading.Thread.Sleep(ATTESA)
-            If WriteAddress(156.ToString, "WORD_WIDE", 3) = "Write Error" Then
+            If WriteAddress(E_METER_COMMAND.ToString, "WORD_WIDE", 3) = "Write Error" Then
                 MessageBox.Show(ResourcesLang(69) & " [C]", ResourcesLang(233) & " : " & ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 FlgOK = False
             Else
@@ -1222,7 +1222,7 @@ Module Funzioni_Programma
         End If
         If FlgOK Then
             Threading.Thread.Sleep(ATTESA)
-            Dim ReadData As String = ReadAddress(832.ToString, "ALL")
+            Dim ReadData As String = ReadAddress(DATA_METER_D_ADDR.ToString, "ALL")
             TrovaIdContatore(Nodo)
             Dim Posizione As String
             For idUtenza As Integer = 0 To 3 'Fino a 4 Utenze
@@ -1249,13 +1249,13 @@ Module Funzioni_Programma
     End Function
     Public Function Write_Costs(ByVal Nodo As Integer) As Boolean
         Dim FlgOK As Boolean = True
-        If WriteAddress(154.ToString, "WORD_WIDE", ((Nodo \ 4) + 1)) = "Write Error" Then
+        If WriteAddress(E_METER_NODE.ToString, "WORD_WIDE", ((Nodo \ 4) + 1)) = "Write Error" Then
             MessageBox.Show(ResourcesLang(69) & " [E]", ResourcesLang(234) & " : " & ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
             FlgOK = False
         End If
         If FlgOK Then
             Threading.Thread.Sleep(ATTESA)
-            If WriteAddress(159.ToString, "WORD_WIDE", 960) = "Write Error" Then
+            If WriteAddress(E_METER_W_ADDR.ToString, "WORD_WIDE", DATA_METER_W_ADDR) = "Write Error" Then
                 MessageBox.Show(ResourcesLang(69) & " [F]", ResourcesLang(234) & " : " & ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 FlgOK = False
             End If
@@ -1274,7 +1274,7 @@ Module Funzioni_Programma
                     Case 3
                         StringaCostiHex = Double_To_FloatingPoint(My.Settings.Costo_Fascia_4)
                 End Select
-                If WriteAddress((960 + (idUtenza * 4)).ToString, "DOUBLE_WIDE", Convert.ToInt64(StringaCostiHex, 16)) = "Write Error" Then
+                If WriteAddress((DATA_METER_W_ADDR + (idUtenza * 4)).ToString, "DOUBLE_WIDE", Convert.ToInt64(StringaCostiHex, 16)) = "Write Error" Then
                     MessageBox.Show(ResourcesLang(69) & " [G]", ResourcesLang(234) & " : " & ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
                     FlgOK = False
                     Exit For
@@ -1283,7 +1283,7 @@ Module Funzioni_Programma
         End If
         If FlgOK Then
             Threading.Thread.Sleep(ATTESA)
-            If WriteAddress(156.ToString, "WORD_WIDE", 4) = "Write Error" Then
+            If WriteAddress(E_METER_COMMAND.ToString, "WORD_WIDE", 4) = "Write Error" Then
                 MessageBox.Show(ResourcesLang(69) & " [H]", ResourcesLang(234) & " : " & ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 FlgOK = False
             Else
@@ -1294,20 +1294,20 @@ Module Funzioni_Programma
     End Function
     Public Function Read_Credit(ByVal Nodo As Integer) As Boolean
         Dim FlgOk As Boolean = True
-        If WriteAddress(154.ToString, "WORD_WIDE", ((Nodo \ 4) + 1)) = "Write Error" Then
+        If WriteAddress(E_METER_NODE.ToString, "WORD_WIDE", ((Nodo \ 4) + 1)) = "Write Error" Then
             MessageBox.Show(ResourcesLang(69) & " [A]", ResourcesLang(211) & " : " & ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
             FlgOk = False
         End If
         If FlgOk Then
             Threading.Thread.Sleep(ATTESA)
-            If WriteAddress(157.ToString, "WORD_WIDE", 832) = "Write Error" Then
+            If WriteAddress(E_METER_D_ADDR.ToString, "WORD_WIDE", DATA_METER_D_ADDR) = "Write Error" Then
                 MessageBox.Show(ResourcesLang(69) & " [B]", ResourcesLang(211) & " : " & ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 FlgOk = False
             End If
         End If
         If FlgOk Then
             Threading.Thread.Sleep(ATTESA)
-            If WriteAddress(156.ToString, "WORD_WIDE", 1) = "Write Error" Then
+            If WriteAddress(E_METER_COMMAND.ToString, "WORD_WIDE", 1) = "Write Error" Then
                 MessageBox.Show(ResourcesLang(69) & " [C]", ResourcesLang(211) & " : " & ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 FlgOk = False
             Else
@@ -1316,7 +1316,7 @@ Module Funzioni_Programma
         End If
         If FlgOk Then
             Threading.Thread.Sleep(ATTESA)
-            Dim ReadData As String = ReadAddress(832.ToString, "ALL")
+            Dim ReadData As String = ReadAddress(DATA_METER_D_ADDR.ToString, "ALL")
             TrovaIdContatore(Nodo)
             Dim Posizione As String
             For idUtenza As Integer = 0 To ElencoContatori(IdCnt).Num_Utenze - 1
@@ -1334,20 +1334,20 @@ Module Funzioni_Programma
     End Function
     Public Function Write_Credit(ByVal Nodo As Integer, ByVal AddCredit As Double) As Boolean
         Dim FlgOk As Boolean = True
-        If WriteAddress(154.ToString, "WORD_WIDE", ((Nodo \ 4) + 1)) = "Write Error" Then
+        If WriteAddress(E_METER_NODE.ToString, "WORD_WIDE", ((Nodo \ 4) + 1)) = "Write Error" Then
             MessageBox.Show(ResourcesLang(69) & " [E]", ResourcesLang(212) & " : " & ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
             FlgOk = False
         End If
         If FlgOk Then
             Threading.Thread.Sleep(ATTESA)
-            If WriteAddress(159.ToString, "WORD_WIDE", 960) = "Write Error" Then
+            If WriteAddress(E_METER_W_ADDR.ToString, "WORD_WIDE", DATA_METER_W_ADDR) = "Write Error" Then
                 MessageBox.Show(ResourcesLang(69) & " [F]", ResourcesLang(212) & " : " & ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 FlgOk = False
             End If
         End If
         If FlgOk Then
             Threading.Thread.Sleep(ATTESA)
-            If WriteAddress(155.ToString, "WORD_WIDE", (Nodo Mod 4) + 0) = "Write Error" Then
+            If WriteAddress(E_METER_CHAN.ToString, "WORD_WIDE", (Nodo Mod 4) + 0) = "Write Error" Then
                 MessageBox.Show(ResourcesLang(69) & " [F]", ResourcesLang(212) & " : " & ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 FlgOk = False
             End If
@@ -1356,14 +1356,14 @@ Module Funzioni_Programma
             TrovaIdContatore(Nodo)
             Threading.Thread.Sleep(ATTESA)
             Dim StringaHex As String = Double_To_FloatingPoint(AddCredit)
-            If WriteAddress(960.ToString, "DOUBLE_WIDE", Convert.ToInt64(StringaHex, 16)) = "Write Error" Then
+            If WriteAddress(DATA_METER_W_ADDR.ToString, "DOUBLE_WIDE", Convert.ToInt64(StringaHex, 16)) = "Write Error" Then
                 MessageBox.Show(ResourcesLang(69) & " [G]", ResourcesLang(212) & " : " & ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 FlgOk = False
             End If
         End If
         If FlgOk Then
             Threading.Thread.Sleep(ATTESA)
-            If WriteAddress(156.ToString, "WORD_WIDE", 5) = "Write Error" Then
+            If WriteAddress(E_METER_COMMAND.ToString, "WORD_WIDE", 5) = "Write Error" Then
                 MessageBox.Show(ResourcesLang(69) & " [H]", ResourcesLang(212) & " : " & ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 FlgOk = False
             Else
@@ -1386,20 +1386,20 @@ Module Funzioni_Programma
     End Sub
     Public Function Read_All(ByVal Nodo As Integer) As Boolean
         Dim FlgOK As Boolean = True
-        If WriteAddress(154.ToString, "WORD_WIDE", ((Nodo \ 4) + 1)) = "Write Error" Then
+        If WriteAddress(E_METER_NODE.ToString, "WORD_WIDE", ((Nodo \ 4) + 1)) = "Write Error" Then
             MessageBox.Show(ResourcesLang(69) & " [A]", ResourcesLang(211) & " : " & ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
             FlgOK = False
         End If
         If FlgOK Then
             Threading.Thread.Sleep(ATTESA)
-            If WriteAddress(157.ToString, "WORD_WIDE", 832) = "Write Error" Then
+            If WriteAddress(E_METER_D_ADDR.ToString, "WORD_WIDE", DATA_METER_D_ADDR) = "Write Error" Then
                 MessageBox.Show(ResourcesLang(69) & " [B]", ResourcesLang(211) & " : " & ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 FlgOK = False
             End If
         End If
         If FlgOK Then
             Threading.Thread.Sleep(ATTESA)
-            If WriteAddress(156.ToString, "WORD_WIDE", 1) = "Write Error" Then
+            If WriteAddress(E_METER_COMMAND.ToString, "WORD_WIDE", 1) = "Write Error" Then
                 MessageBox.Show(ResourcesLang(69) & " [C]", ResourcesLang(211) & " : " & ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 FlgOK = False
             Else
@@ -1408,7 +1408,7 @@ Module Funzioni_Programma
         End If
         If FlgOK Then
             Threading.Thread.Sleep(ATTESA)
-            Dim ReadData As String = ReadAddress(832.ToString, "ALL")
+            Dim ReadData As String = ReadAddress(DATA_METER_D_ADDR.ToString, "ALL")
             TrovaIdContatore(Nodo)
             Dim Posizione As String
             For idUtenza As Integer = 0 To ElencoContatori(IdCnt).Num_Utenze - 1
@@ -1425,7 +1425,7 @@ Module Funzioni_Programma
         'Comando Risalita Potenza Utenza--------------------------------------------------
         If FlgOK Then
             Threading.Thread.Sleep(ATTESA)
-            If WriteAddress(156.ToString, "WORD_WIDE", 6) = "Write Error" Then
+            If WriteAddress(E_METER_COMMAND.ToString, "WORD_WIDE", 6) = "Write Error" Then
                 MessageBox.Show(ResourcesLang(69) & " [C]", ResourcesLang(222) & " : " & ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 FlgOK = False
             Else
@@ -1434,7 +1434,7 @@ Module Funzioni_Programma
         End If
         If FlgOK Then
             Threading.Thread.Sleep(ATTESA)
-            Dim ReadData2 As String = ReadAddress(832.ToString, "DOUBLE_WIDE")
+            Dim ReadData2 As String = ReadAddress(DATA_METER_D_ADDR.ToString, "DOUBLE_WIDE")
             If ReadData2 = "Read Error" Then
                 MessageBox.Show(ResourcesLang(69) & " [D]", ResourcesLang(222) & " : " & ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 FlgOK = False
@@ -1448,7 +1448,7 @@ Module Funzioni_Programma
         'Comando Risalita Energia Utenza--------------------------------------------------
         If FlgOK Then
             Threading.Thread.Sleep(ATTESA)
-            If WriteAddress(156.ToString, "WORD_WIDE", 7) = "Write Error" Then
+            If WriteAddress(E_METER_COMMAND.ToString, "WORD_WIDE", 7) = "Write Error" Then
                 MessageBox.Show(ResourcesLang(69) & " [C]", ResourcesLang(223) & " : " & ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 FlgOK = False
             Else
@@ -1457,7 +1457,7 @@ Module Funzioni_Programma
         End If
         If FlgOK Then
             Threading.Thread.Sleep(ATTESA)
-            Dim ReadData3 As String = ReadAddress(832.ToString, "ALL")
+            Dim ReadData3 As String = ReadAddress(DATA_METER_D_ADDR.ToString, "ALL")
             TrovaIdContatore(Nodo)
             For idUtenza As Integer = 0 To ElencoContatori(IdCnt).Num_Utenze - 1
                 Dim Posizione3 As String = If(ReadData3 = "Read Error", ReadData3, ReadData3.Substring(12 + (16 * idUtenza), 4) & ReadData3.Substring(8 + (16 * idUtenza), 4) & ReadData3.Substring(4 + (16 * idUtenza), 4) & ReadData3.Substring(0 + (16 * idUtenza), 4))
@@ -1507,7 +1507,7 @@ Module Funzioni_Programma
         Dim FlgOk As Boolean = False
         Threading.Thread.Sleep(ATTESA)
         Do
-            ValReadString = ReadAddress(156.ToString, "WORD_WIDE")
+            ValReadString = ReadAddress(E_METER_COMMAND.ToString, "WORD_WIDE")
             If ValReadString = "0000" Then
                 FlgOk = True
             Else

@@ -196,9 +196,9 @@ Public Class MDIMain
                             frmWait.Refresh()
                             frmWait.BringToFront()
                             Dim Tst = CreaStringaToSend(k)
-                            ' A reply holding a &HF character or shorter than 12 characters is
+                            ' A reply holding a NACK character or shorter than 12 characters is
                             ' skipped and the next k is tried, which already reads a further slot.
-                            If Tst.Contains(Convert.ToChar(&HF)) Or Tst.Length < 12 Then Continue For
+                            If Tst.Contains(Convert.ToChar(NACK)) Or Tst.Length < 12 Then Continue For
                             'controllo data : primo tentativo
                             If Convert.ToInt32(Tst.Substring(1, 4), 16) < 2015 Then Exit For
                             If Convert.ToInt32(Tst.Substring(1, 4), 16) > Now.Year Then Exit For
@@ -222,7 +222,7 @@ Public Class MDIMain
                             frmWait.BringToFront()
                             For k = 0 To 3
                                 Dim tmp As String = CreaStringaToSend(k)
-                                If tmp.Contains(Convert.ToChar(&HF)) Or tmp.Length < 12 Then Continue For
+                                If tmp.Contains(Convert.ToChar(NACK)) Or tmp.Length < 12 Then Continue For
                                 ' The four 4-character groups are stored in reverse order, so
                                 ' reply characters 1 to 16 "AAAABBBBCCCCDDDD" become
                                 ' "DDDDCCCCBBBBAAAA". If every k attempt is skipped, Dt(j) keeps
@@ -244,7 +244,7 @@ Public Class MDIMain
                                 For k = 0 To 3
                                     For n = 0 To 3
                                         Dim tmp As String = CreaStringaToSend(n)
-                                        If tmp.Contains(Convert.ToChar(&HF)) Or tmp.Length < 12 Then Continue For
+                                        If tmp.Contains(Convert.ToChar(NACK)) Or tmp.Length < 12 Then Continue For
                                         ElencoContatori.Item(i).ElencoUtenze.Item(j).Consumi(k) = tmp.Substring(13, 4) + tmp.Substring(9, 4) + tmp.Substring(5, 4) + tmp.Substring(1, 4)
                                         Exit For
                                     Next
@@ -362,10 +362,10 @@ Public Class MDIMain
                     MessageBox.Show(ResourcesLang(106), ResourcesLang(100), MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Exit Sub
                 End If
-                ' The modem write runs only after the user confirms. A reply of "Write Error" is
+                ' The erase runs only after the user confirms. A reply of "Write Error" is
                 ' reported as a failure and any other reply as success.
                 If MessageBox.Show(ResourcesLang(221), ResourcesLang(100), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
-                    Dim rsp As String = WriteAddress(CStr(156), "WORD_WIDE", 43605L)
+                    Dim rsp As String = WriteAddress(E_METER_COMMAND.ToString, "WORD_WIDE", CANCELLA_TUTTO)
                     If rsp = "Write Error" Then MessageBox.Show(ResourcesLang(206), ResourcesLang(100), MessageBoxButtons.OK, MessageBoxIcon.Error) Else MessageBox.Show(ResourcesLang(105), ResourcesLang(100), MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
                     MessageBox.Show(ResourcesLang(105), ResourcesLang(100), MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -384,7 +384,7 @@ Public Class MDIMain
     End Sub
 
     ''' <summary>
-    ''' Each call reads the next slot: the request address is &amp;H2000000 + PartialOffset, and
+    ''' Each call reads the next slot: the request address is OFFSET_QUAD_FLASH + PartialOffset, and
     ''' PartialOffset grows by 8 whether or not the reply is usable. A retry therefore never
     ''' re-reads the same slot. With PartialOffset 16 the address text is "02000010".
     ''' </summary>
@@ -397,10 +397,10 @@ Public Class MDIMain
         ' throws before anything is sent, and in btnScarica that lands in its Catch and ends the
         ' download.
         If t > 3 Then Throw New ArgumentException(ResourcesLang(4) & " : " & ResourcesLang(178))
-        Dim TmpAddress As String = Hex(&H2000000 + PartialOffset).PadLeft(8, "0"c)
+        Dim TmpAddress As String = Hex(OFFSET_QUAD_FLASH + PartialOffset).PadLeft(8, "0"c)
         Dim checkstring = "00q" & TmpAddress & "04"
         ' The frame is STX, then the check string, its CalcolaCheck checksum, and ETX.
-        outstr = (Convert.ToChar(2)) & checkstring & CalcolaCheck(checkstring) & Convert.ToChar(3)
+        outstr = Convert.ToChar(STX) & checkstring & CalcolaCheck(checkstring) & Convert.ToChar(ETX)
         Dim ret As String = SendString(outstr)
         PartialOffset = PartialOffset + 8
         Return ret

@@ -224,7 +224,7 @@ Public Class frmAreaRiservata
         If rbAnnule.Checked = True Then                 '   Annule
             DataIni = New Date(CInt(cmbAnno.Text), 1, 1)
             DataFin = New Date(CInt(cmbAnno.Text), 12, 31)
-            Id_Periodo_Sel = 0
+            Id_Periodo_Sel = PERIODO_SEL.ANNUALE
         ElseIf rbMensile.Checked = True Then            '   Mensile
             DataIni = New Date(CInt(cmbAnno.Text), cmbMese.SelectedIndex + 1, 1)
             ' DataIni becomes the last day of the previous month, and DataFin the month's last day
@@ -233,20 +233,20 @@ Public Class frmAreaRiservata
             ' MaxDay is the value left by the last CaricaGiorni call, so the month combo and
             ' MaxDay must stay in step.
             DataFin = New Date(CInt(cmbAnno.Text), cmbMese.SelectedIndex + 1, MaxDay)
-            Id_Periodo_Sel = 1
+            Id_Periodo_Sel = PERIODO_SEL.MENSILE
         ElseIf rbSettimanale.Checked = True Then        '   Settimanale
             DataIni = New Date(CInt(cmbAnno.Text), cmbMese.SelectedIndex + 1, CInt(cmbIniDay.Text))
             ' DataIni is moved to the day before the start, and the period text adds one day back.
             ' Start 10 gives DataIni 9 and DataFin 16, shown as 10 to 16, seven days.
             DataIni = DataIni.AddDays(-1)
             DataFin = DataIni.AddDays(7)
-            Id_Periodo_Sel = 2
+            Id_Periodo_Sel = PERIODO_SEL.SETTIMANALE
         Else                                            '   Giornaliero
             DataIni = New Date(CInt(cmbAnno.Text), cmbMese.SelectedIndex + 1, CInt(cmbIniDay.Text))
             DataFin = DataIni
             ' DataFin is the chosen day and DataIni the day before it.
             DataIni = DataIni.AddDays(-1)
-            Id_Periodo_Sel = 3
+            Id_Periodo_Sel = PERIODO_SEL.GIORNALIERO
         End If
 
         If rbGiornaliero.Checked = True Then

@@ -7,9 +7,9 @@ Public Class frmClienteUtenza
     ''' Snapshot of the shared link arrays, taken at load and copied back on cancel. Covers indices
     ''' 0 to 399, the same range the load and cancel loops walk.
     ''' </summary>
-    Private Save_Cliente_Utenza(399) As Integer
-    Private Save_FTPWeek_Utenza(399) As String
-    Private Save_FTPMonth_Utenza(399) As String
+    Private Save_Cliente_Utenza(MAX_NUM_UTENZE - 1) As Integer
+    Private Save_FTPWeek_Utenza(MAX_NUM_UTENZE - 1) As String
+    Private Save_FTPMonth_Utenza(MAX_NUM_UTENZE - 1) As String
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         ' The change handlers have already written these values. Writing them again here makes
@@ -26,7 +26,7 @@ Public Class frmClienteUtenza
 
         ' Edits go straight into the shared arrays through the change handlers. Cancel must
         ' therefore restore all 400 entries, not only the current point.
-        For i = 0 To 399
+        For i = 0 To MAX_NUM_UTENZE - 1
             Cliente_Utenza(i) = Save_Cliente_Utenza(i)
             FTPWeek_Utenza(i) = Save_FTPWeek_Utenza(i)
             FTPMonth_Utenza(i) = Save_FTPMonth_Utenza(i)
@@ -60,7 +60,7 @@ Public Class frmClienteUtenza
         ' boxes below then does not overwrite the shared arrays or move Id_Utenza.
         FlgOnLoad = True
 
-        For i = 0 To 399
+        For i = 0 To MAX_NUM_UTENZE - 1
             Save_Cliente_Utenza(i) = Cliente_Utenza(i)
             Save_FTPWeek_Utenza(i) = FTPWeek_Utenza(i)
             Save_FTPMonth_Utenza(i) = FTPMonth_Utenza(i)

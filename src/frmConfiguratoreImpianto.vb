@@ -124,9 +124,9 @@ Public Class frmConfiguratoreImpianto
 
         ' The lists alone allow up to 200*2 + 100*4 + 400 = 1200 users, so the limit is enforced
         ' here.
-        If Tot_Utenze > 400 Then
+        If Tot_Utenze > MAX_NUM_UTENZE Then
 
-            MessageBox.Show(ResourcesLang(110) & " " & 400.ToString & " !", ResourcesLang(5) & " : " & ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show(ResourcesLang(110) & " " & MAX_NUM_UTENZE.ToString & " !", ResourcesLang(5) & " : " & ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
             Return False
 

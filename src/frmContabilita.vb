@@ -369,7 +369,7 @@ Public Class frmContabilita
 
             DataIni = New Date(CInt(cmbAnno.Text), 1, 1)
             DataFin = New Date(CInt(cmbAnno.Text), 12, 31)
-            Id_Periodo_Sel = 0
+            Id_Periodo_Sel = PERIODO_SEL.ANNUALE
 
         ElseIf rbMensile.Checked Then
 
@@ -379,21 +379,21 @@ Public Class frmContabilita
             ' 28/02/2017 to 31/03/2017.
             DataIni = DataIni.AddDays(-1)
             DataFin = New Date(CInt(cmbAnno.Text), cmbMese.SelectedIndex + 1, MaxDay)
-            Id_Periodo_Sel = 1
+            Id_Periodo_Sel = PERIODO_SEL.MENSILE
 
         ElseIf rbSettimanale.Checked Then
 
             DataIni = New Date(CInt(cmbAnno.Text), cmbMese.SelectedIndex + 1, CInt(cmbIniDay.Text))
             DataIni = DataIni.AddDays(-1)
             DataFin = DataIni.AddDays(7)
-            Id_Periodo_Sel = 2
+            Id_Periodo_Sel = PERIODO_SEL.SETTIMANALE
 
         Else
 
             DataIni = New Date(CInt(cmbAnno.Text), cmbMese.SelectedIndex + 1, CInt(cmbIniDay.Text))
             DataFin = DataIni
             DataIni = DataIni.AddDays(-1)
-            Id_Periodo_Sel = 3
+            Id_Periodo_Sel = PERIODO_SEL.GIORNALIERO
 
         End If
 
@@ -594,7 +594,7 @@ Public Class frmContabilita
         ' 1 - 5 - 1 = 80 dots. StrDup raises an error on a negative count, so labels and amounts
         ' must fit.
         rtbContabilita.Text &= "  " & ResourcesLang(168) & " : " & _
-                                StrDup(93 - ResourcesLang(168).Length - SimValuta.Length - Importo_Totale.ToString("0.00").Length - 1, "."c) & _
+                                StrDup(LEN_LINE_PAGE - ResourcesLang(168).Length - SimValuta.Length - Importo_Totale.ToString("0.00").Length - 1, "."c) & _
                                 " " & Importo_Totale.ToString("0.00") & " " & SimValuta & vbCrLf
 
         rtbContabilita.Text &= vbCrLf & vbCrLf
@@ -611,11 +611,11 @@ Public Class frmContabilita
             rtbContabilita.Text &= "  ** " & ResourcesLang(147) & " " & (i + 1).ToString & " **" & vbCrLf
 
             rtbContabilita.Text &= "  " & ResourcesLang(104) & " : " & _
-                                   StrDup(93 - ResourcesLang(104).Length - Consumo_Double(i).ToString("0.00").Length - 4, "."c) & _
+                                   StrDup(LEN_LINE_PAGE - ResourcesLang(104).Length - Consumo_Double(i).ToString("0.00").Length - 4, "."c) & _
                                    " " & Consumo_Double(i).ToString("0.00") & " kWh" & vbCrLf
 
             rtbContabilita.Text &= "  " & ResourcesLang(175) & " : " & _
-                                   StrDup(93 - ResourcesLang(175).Length - SimValuta.Length - Importo_Fascia(i).ToString("0.00").Length - 1, "."c) & _
+                                   StrDup(LEN_LINE_PAGE - ResourcesLang(175).Length - SimValuta.Length - Importo_Fascia(i).ToString("0.00").Length - 1, "."c) & _
                                    " " & Importo_Fascia(i).ToString("0.00") & " " & SimValuta & vbCrLf
 
             rtbContabilita.Text &= vbCrLf

@@ -319,7 +319,7 @@ Public Class frmCostiCredito
 
         Try
             'Stabilisco il valore minimo 
-            MinValueText = 0
+            MinValueText = MIN_LONG
 
             ' An empty box becomes "0". This also raises TextChanged again.
             If (ObjCtrl.Text = String.Empty) Then
@@ -327,7 +327,7 @@ Public Class frmCostiCredito
             End If
 
             'Stabilisco il valore massimo
-            MaxValueText = 4294967295
+            MaxValueText = MAX_LONG
 
         Catch ex As Exception
             ' If the setup fails, the limit drops to 0, so the clamp below forces the text to 0.

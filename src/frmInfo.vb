@@ -25,7 +25,7 @@ Public Class frmInfo
         ' Impostare il titolo della form.
         Dim asmTitle As String
         If (My.Application.Info.Title <> "") Then
-            asmTitle = "SoftwareEnergyManager"
+            asmTitle = NOME_PROGETTO
         Else
             asmTitle = System.IO.Path.GetFileNameWithoutExtension(My.Application.Info.AssemblyName)
         End If
@@ -42,7 +42,7 @@ Public Class frmInfo
                                   vbCrLf & "00000 Città - ITALY" & _
                                   vbCrLf & "Tel : 000/000000" & _
                                   vbCrLf & "Fax : 000/000001"
-        LabelProductName.Text = "SoftwareEnergyManager"
+        LabelProductName.Text = NOME_PROGETTO
         LabelVersion.Text = String.Format(ResourcesLang(38) & " {0}", My.Application.Info.Version.ToString)
         LabelData.Text = "Data " & My.Application.Info.Copyright
         LabelCompanyName.Text = My.Application.Info.CompanyName

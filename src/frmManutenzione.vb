@@ -49,8 +49,8 @@ Public Class frmManutenzione
             For i = 0 To ElencoContatori.Count - 1
                 For j = 0 To (ElencoContatori(i).Num_Utenze - 1)
                     ' The index runs on across all counters, so utility n always sits at address
-                    ' 1000 + n; the reset handler relies on the same mapping.
-                    indirizzo = 1000 + indice_manutenzioni
+                    ' DATA_INI_MAN + n; the reset handler relies on the same mapping.
+                    indirizzo = DATA_INI_MAN + indice_manutenzioni
                     risposta = ReadAddress(indirizzo.ToString, "DOUBLE_WIDE")
 
                     ' Exit For leaves only the inner loop; the outer loop goes on with the next
@@ -120,7 +120,7 @@ Public Class frmManutenzione
                     Call InizializzaSerRem(String.Empty)
 
                     ' Writes 2160 to the same address the reading used.
-                    If WriteAddress((1000 + i).ToString, "WORD_WIDE", 2160) = "Write Error" Then
+                    If WriteAddress((DATA_INI_MAN + i).ToString, "WORD_WIDE", 2160) = "Write Error" Then
                         MessageBox.Show(ResourcesLang(69), ResourcesLang(117) + " : " + ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
                         GoTo FINE
                     Else

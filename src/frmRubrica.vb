@@ -41,7 +41,7 @@ Public Class frmRubrica
                 ' RemoveAt shifts every later contact down one place. Any of the 400
                 ' Cliente_Utenza entries holding the removed contact's 1-based number or a higher
                 ' one is reset to 0, so none points at the wrong contact.
-                For Loop1 = 0 To 399
+                For Loop1 = 0 To MAX_NUM_UTENZE - 1
                     If Cliente_Utenza(Loop1) >= dgvRubrica.CurrentCellAddress.Y + 1 Then
                         Cliente_Utenza(Loop1) = 0
                     End If
@@ -300,7 +300,7 @@ Public Class frmRubrica
             ' one. If reading fails partway, the list keeps only the rows read so far and
             ' SalvaRubrica is not reached.
             RubricaClienti.Clear()
-            For Utenza As Integer = 0 To 399
+            For Utenza As Integer = 0 To MAX_NUM_UTENZE - 1
                 Cliente_Utenza(Utenza) = 0
             Next
             Do While TmpStreamRead.EndOfStream <> True

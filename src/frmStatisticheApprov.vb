@@ -222,7 +222,7 @@ Public Class frmStatisticheApprov
             DataIni = New Date(CInt(cmbAnno.Text), 1, 1)
             DataFin = New Date(CInt(cmbAnno.Text), 12, 31)
             ' Id_Periodo_Sel is 0 for a year, 1 for a month, 2 for a week and 3 for a day.
-            Id_Periodo_Sel = 0
+            Id_Periodo_Sel = PERIODO_SEL.ANNUALE
         ElseIf rbMensile.Checked Then
             ' Dal primo giorno del mese al giorno finale dello stesso mese
             ' NB : Si Disegna a partire dal giorno 2
@@ -232,7 +232,7 @@ Public Class frmStatisticheApprov
             ' The end day is MaxDay from the last CaricaGiorni call. For example, March 2021 gives
             ' DataIni 28/02/2021 and DataFin 31/03/2021.
             DataFin = New Date(CInt(cmbAnno.Text), cmbMese.SelectedIndex + 1, MaxDay)
-            Id_Periodo_Sel = 1
+            Id_Periodo_Sel = PERIODO_SEL.MENSILE
         ElseIf rbSettimanale.Checked Then
             DataIni = New Date(CInt(cmbAnno.Text), cmbMese.SelectedIndex + 1, CInt(cmbIniDay.Text))
             ' Porta l'inizio ad un giorno precedente
@@ -240,7 +240,7 @@ Public Class frmStatisticheApprov
             ' DataIni is already one day before the start, so adding 7 covers 7 days inclusive.
             ' Start 10/03 gives DataIni 09/03, DataFin 16/03, and a shown range of 10/03–16/03.
             DataFin = DataIni.AddDays(7)
-            Id_Periodo_Sel = 2
+            Id_Periodo_Sel = PERIODO_SEL.SETTIMANALE
         Else
             ' Un giorno preciso
             DataIni = New Date(CInt(cmbAnno.Text), cmbMese.SelectedIndex + 1, CInt(cmbIniDay.Text))
@@ -248,7 +248,7 @@ Public Class frmStatisticheApprov
             DataFin = DataIni
             ' Porta l'inizio ad un giorno precedente
             DataIni = DataIni.AddDays(-1)
-            Id_Periodo_Sel = 3
+            Id_Periodo_Sel = PERIODO_SEL.GIORNALIERO
         End If
         ' Label per gli errori
         If rbGiornaliero.Checked Then

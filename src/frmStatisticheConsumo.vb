@@ -218,7 +218,7 @@ Public Class frmStatisticheConsumo
             DataFin = New Date(CInt(cmbAnno.Text), 12, 31)
 
             ' Aggiorna Flag
-            Id_Periodo_Sel = 0
+            Id_Periodo_Sel = PERIODO_SEL.ANNUALE
 
         ElseIf rbMensile.Checked Then
 
@@ -226,7 +226,7 @@ Public Class frmStatisticheConsumo
             DataFin = New Date(CInt(cmbAnno.Text), cmbMese.SelectedIndex + 1, MaxDay)
 
             ' Aggiorna Flag
-            Id_Periodo_Sel = 1
+            Id_Periodo_Sel = PERIODO_SEL.MENSILE
 
         ElseIf rbSettimanale.Checked Then
 
@@ -236,7 +236,7 @@ Public Class frmStatisticheConsumo
             DataFin = DataIni.AddDays(6)
 
             ' Aggiorna Flag
-            Id_Periodo_Sel = 2
+            Id_Periodo_Sel = PERIODO_SEL.SETTIMANALE
 
         Else
 
@@ -244,7 +244,7 @@ Public Class frmStatisticheConsumo
             DataFin = DataIni
 
             ' Aggiorna Flag
-            Id_Periodo_Sel = 3
+            Id_Periodo_Sel = PERIODO_SEL.GIORNALIERO
 
         End If
 
