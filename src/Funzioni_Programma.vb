@@ -31,8 +31,6 @@ Module Funzioni_Programma
         Try
             Dim Line As String
             Dim Conta As Integer
-            Dim FlgUno As Integer = 0
-            Dim FlgDue As Integer = 0
             Conta = 0
             ResourcesLang = New System.Collections.Generic.Dictionary(Of Integer, String)
             ResourcesLang.Clear()
@@ -521,7 +519,7 @@ Module Funzioni_Programma
                 Return valueRead
             End If
             Try
-                Dim Va As Long = Convert.ToInt64(valueRead, 16)
+                Convert.ToInt64(valueRead, 16)
             Catch ex As Exception
                 valueRead = "Read Error"
             End Try
@@ -640,7 +638,7 @@ Module Funzioni_Programma
     End Function
     Public Function AnalizzaRisposta(ByVal ReadData As String) As Boolean
         Try
-            Dim TextVal As String = Convert.ToInt64(ReadData, 16).ToString
+            Convert.ToInt64(ReadData, 16)
             Val_Float = FloatingPoint_To_Double(ReadData)
         Catch ex As Exception
             ReadData = "Read Error"
@@ -699,7 +697,7 @@ Module Funzioni_Programma
                     MessageBox.Show(MsgError, ResourcesLang(4) & " [A]", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Exit Sub
                 End If
-                Id_Utenza += +1
+                Id_Utenza += 1
             Next
         Next
         DataIni = New Date(Today.Year, Today.Month, 1)
@@ -718,7 +716,7 @@ Module Funzioni_Programma
                     MessageBox.Show(MsgError, ResourcesLang(4) & " [B]", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Exit Sub
                 End If
-                Id_Utenza += +1
+                Id_Utenza += 1
             Next
         Next
         If MessageBox.Show(ResourcesLang(232), ResourcesLang(229), MessageBoxButtons.YesNo, _
@@ -745,7 +743,7 @@ Module Funzioni_Programma
                     Exit Sub
                 End If
                 Threading.Thread.Sleep(500)
-                Id_Utenza += +4
+                Id_Utenza += 4
             Next
             ChiudiSerRem()
             MessageBox.Show(ResourcesLang(236), ResourcesLang(229), MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -779,7 +777,7 @@ Module Funzioni_Programma
                     MessageBox.Show(MsgError, ResourcesLang(4) & " [D]", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Exit Sub
                 End If
-                Id_Utenza += +1
+                Id_Utenza += 1
             Next
         Next
         Id_Utenza = SaveIdUtenza
@@ -804,10 +802,10 @@ Module Funzioni_Programma
         Next
         For idRow = 0 To Max_Day_FTP - 1
             RowFTP &= DataIni.AddDays(idRow).ToShortDateString & ";"
-            RowFTP &= Math.Round(CDbl(Y_Fascia_1(idRow)), 3).ToString & ";"
-            RowFTP &= Math.Round(CDbl(Y_Fascia_2(idRow)), 3).ToString & ";"
-            RowFTP &= Math.Round(CDbl(Y_Fascia_3(idRow)), 3).ToString & ";"
-            RowFTP &= Math.Round(CDbl(Y_Fascia_4(idRow)), 3).ToString
+            RowFTP &= Math.Round(Y_Fascia_1(idRow), 3).ToString & ";"
+            RowFTP &= Math.Round(Y_Fascia_2(idRow), 3).ToString & ";"
+            RowFTP &= Math.Round(Y_Fascia_3(idRow), 3).ToString & ";"
+            RowFTP &= Math.Round(Y_Fascia_4(idRow), 3).ToString
             RowFTP &= vbCrLf
         Next
         RowFTP = RowFTP.Replace(",", ".")
@@ -925,7 +923,7 @@ Module Funzioni_Programma
                     Catch ex As Exception
                         MsgError = ex.Message
                         res = False
-                        idCount += +1
+                        idCount += 1
                         System.Threading.Thread.Sleep(1000)
                     End Try
                 Loop While Not res AndAlso idCount < 3
@@ -1060,15 +1058,15 @@ Module Funzioni_Programma
                                         Parziale_Fascia(IdZ) = 0
                                     Next
                                     If Id_Periodo_Sel <> PERIODO_SEL.GIORNALIERO Then
-                                        IdFascia += +(MonthNew - MonthSave)
+                                        IdFascia += MonthNew - MonthSave
                                     Else
-                                        IdFascia += +1
+                                        IdFascia += 1
                                     End If
                                 Else
                                     If DataIni.AddDays(1) <> Giorno Then
                                         IdFascia = (Giorno - DataIni.AddDays(1)).Days
                                     End If
-                                    IdFascia += +1
+                                    IdFascia += 1
                                 End If
                                 MonthSave = MonthNew
                             End If
@@ -1180,7 +1178,7 @@ Module Funzioni_Programma
                 FileWriter.WriteLine("Contatto_" & Contatti & "_Citta=" & Contatto.Citta)
                 FileWriter.WriteLine("Contatto_" & Contatti & "_Telefono=" & Contatto.Telefono)
                 FileWriter.WriteLine("Contatto_" & Contatti & "_Email=" & Contatto.Email)
-                Contatti += +1
+                Contatti += 1
             Next
             For Utenza As Integer = 0 To MAX_NUM_UTENZE - 1
                 FileWriter.WriteLine("ClienteUtenza_" & Utenza.ToString.PadLeft(3, "0") & "=" & Cliente_Utenza(Utenza))
@@ -1347,7 +1345,7 @@ Module Funzioni_Programma
         End If
         If FlgOk Then
             Threading.Thread.Sleep(ATTESA)
-            If WriteAddress(E_METER_CHAN.ToString, "WORD_WIDE", (Nodo Mod 4) + 0) = "Write Error" Then
+            If WriteAddress(E_METER_CHAN.ToString, "WORD_WIDE", Nodo Mod 4) = "Write Error" Then
                 MessageBox.Show(ResourcesLang(69) & " [F]", ResourcesLang(212) & " : " & ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 FlgOk = False
             End If
@@ -1512,7 +1510,7 @@ Module Funzioni_Programma
                 FlgOk = True
             Else
                 FlgOk = False
-                Contatore += +1
+                Contatore += 1
                 Threading.Thread.Sleep(500)
             End If
         Loop Until ((ValReadString = "0000") OrElse (Contatore >= 10))

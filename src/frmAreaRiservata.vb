@@ -382,7 +382,7 @@ Public Class frmAreaRiservata
             End If
             ' PtX and PtY come from the last CalcolaPuntiGrafico call in this pass. That is the
             ' chosen band, or for Totale PtX from band 4 with PtY replaced by the sum.
-            GraficoAreaRiservata.Series(0).Points.AddXY(Convert.ToDouble(PtX.ToString), Convert.ToDouble(PtY.ToString))
+            GraficoAreaRiservata.Series(0).Points.AddXY(PtX, PtY)
             ' Points were cleared at the start, so point index Periodo matches LP(Periodo). LP
             ' must hold NPeriodi labels.
             GraficoAreaRiservata.Series(0).Points(Periodo).AxisLabel = LP(Periodo)

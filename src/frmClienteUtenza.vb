@@ -156,7 +156,7 @@ Public Class frmClienteUtenza
             lblValPower.Text = "0 W"
             lblValEnergy.Text = "0 kWh"
 
-            idUt = cmbUtenza.SelectedIndex + 0
+            idUt = cmbUtenza.SelectedIndex
             If Funzioni_Programma.Read_All(idUt) Then
                 ' The points of the meters before ElencoContatori(IdCnt) are counted off the
                 ' selection, to index the point inside that meter: with two CEMC02, selection 3

@@ -18,7 +18,7 @@ Public Class frmContabilita
         ' it is cleared only after the first refresh.
         FlgOnLoad = True
 
-        Me.Icon = My.Resources.Resources.VALNOTRA
+        Me.Icon = My.Resources.VALNOTRA
 
         ' Id_Utenza must be set before the form loads, because the label text and the cost reading
         ' use it.
@@ -62,11 +62,9 @@ Public Class frmContabilita
 
         Try
 
-            Dim Conf As Boolean
-
             InizializzaSerRem(String.Empty)
 
-            Conf = Read_Costs(Id_Utenza)
+            Read_Costs(Id_Utenza)
 
         Catch Excep As Exception
 
@@ -484,14 +482,14 @@ Public Class frmContabilita
 
         ' Cost is consumption times the band's unit cost from settings, rounded to cents, e.g.
         ' 123.456 kWh at 0.2 gives 24.69. Math.Round without a mode rounds halves to even.
-        Importo_Fascia(0) = Math.Round(CDbl(Consumo_Fascia(0)) * CDbl(My.Settings.Costo_Fascia_1), 2)
-        Importo_Fascia(1) = Math.Round(CDbl(Consumo_Fascia(1)) * CDbl(My.Settings.Costo_Fascia_2), 2)
-        Importo_Fascia(2) = Math.Round(CDbl(Consumo_Fascia(2)) * CDbl(My.Settings.Costo_Fascia_3), 2)
-        Importo_Fascia(3) = Math.Round(CDbl(Consumo_Fascia(3)) * CDbl(My.Settings.Costo_Fascia_4), 2)
+        Importo_Fascia(0) = Math.Round(Consumo_Fascia(0) * My.Settings.Costo_Fascia_1, 2)
+        Importo_Fascia(1) = Math.Round(Consumo_Fascia(1) * My.Settings.Costo_Fascia_2, 2)
+        Importo_Fascia(2) = Math.Round(Consumo_Fascia(2) * My.Settings.Costo_Fascia_3, 2)
+        Importo_Fascia(3) = Math.Round(Consumo_Fascia(3) * My.Settings.Costo_Fascia_4, 2)
 
         For i As Integer = 0 To 3
 
-            Consumo_Double(i) = Math.Round(CDbl(Consumo_Fascia(i)), 2)
+            Consumo_Double(i) = Math.Round(Consumo_Fascia(i), 2)
 
         Next
 

@@ -139,7 +139,7 @@ Public Class frmCostiCredito
         Dim iUtenza As Integer
         Try
             cmbUtenza.Enabled = False
-            iUtenza = (cmbUtenza.SelectedIndex + 0)
+            iUtenza = cmbUtenza.SelectedIndex
 
             ' A failed read shows 0 instead of an error.
             If Not Read_Credit(iUtenza) Then
@@ -182,7 +182,7 @@ Public Class frmCostiCredito
         Try
             cmbUtenza.Enabled = False
 
-            iUtenza = (cmbUtenza.SelectedIndex + 0)
+            iUtenza = cmbUtenza.SelectedIndex
 
             ' CDbl parses with the current culture, and the value is rounded to 2 decimals. For
             ' example, "0,1234" is stored as 0.12.
@@ -221,7 +221,7 @@ Public Class frmCostiCredito
         Try
             cmbUtenza.Enabled = False
 
-            iUtenza = (cmbUtenza.SelectedIndex + 0)
+            iUtenza = cmbUtenza.SelectedIndex
             ' This parses with the current culture, and the key filter allows only a comma as the
             ' decimal separator.
             myCredito = Convert.ToDouble(txtCreditoAcq.Text)
@@ -265,8 +265,6 @@ Public Class frmCostiCredito
         AggiungiEventiTextBox(txtCreditoAcq)
     End Sub
     Private Sub AggiungiEventiTextBox(ByVal Ctrl As Control)
-        Dim ObjCtrl As ComponentFactory.Krypton.Toolkit.KryptonTextBox = DirectCast(Ctrl, ComponentFactory.Krypton.Toolkit.KryptonTextBox)
-
         ' All the text is selected on focus and on click, so typing replaces the current value.
         AddHandler Ctrl.GotFocus, AddressOf CostiAcqu_GotFocus
         AddHandler Ctrl.MouseClick, AddressOf CostiAcqu_GotFocus

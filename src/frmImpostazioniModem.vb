@@ -16,7 +16,7 @@ Public Class frmImpostazioniModem
     End Sub
 
     Private Sub frmImpostazioniRete_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Icon = My.Resources.Resources.VALNOTRA
+        Icon = My.Resources.VALNOTRA
 
         AggiornaTestiImpostazioniRete()
     End Sub
@@ -34,7 +34,6 @@ Public Class frmImpostazioniModem
 		Dim Q As Boolean
 		Dim fileReader As System.IO.FileStream = Nothing
 		Dim myInfo As System.IO.FileInfo
-		Dim AsciiBuffer As Integer
 		Dim BytesToSend() As Byte
 
 		Try

@@ -62,14 +62,13 @@ Public Class frmInvioEmail
                 'Invio mail
                 'Create the smtp client.
                 Dim mailClient = New SmtpClient()
-                Dim Message As MailMessage = New MailMessage()
+                Dim Message As New MailMessage()
                 mailClient.EnableSsl = My.Settings.EnableSSL
                 ' The timeout is in milliseconds: 10000 is 10 seconds.
                 mailClient.Timeout = 10000
                 mailClient.Credentials = New System.Net.NetworkCredential(My.Settings.SMTP_Username, My.Settings.SMTP_Password)
                 mailClient.Port = My.Settings.SMTP_Port
                 mailClient.Host = My.Settings.SMTP_Server
-                Message = New MailMessage()
                 Message.From = New MailAddress(My.Settings.FROM_Email_Addr)
                 ' Recipient 1 is always added, because its check box is fixed on and disabled in
                 ' the designer.

@@ -401,8 +401,6 @@ Public Class frmOpzioni
     End Sub
 
     Private Sub AggiungiEventiTextBox(ByVal Ctrl As Control)
-        ' The cast fails for anything that is not a TextBox, which the handlers below also assume.
-        Dim TxtBox As TextBox = DirectCast(Ctrl, TextBox)
         AddHandler Ctrl.GotFocus, AddressOf Controls_GotFocus_Click
         AddHandler Ctrl.MouseClick, AddressOf Controls_GotFocus_Click
         AddHandler Ctrl.Click, AddressOf Controls_GotFocus_Click

@@ -316,13 +316,13 @@ Public Class frmStatisticheApprov
             For n = 1 To 7
                 ' DataIni is the day before the start, so n = 1..7 names the seven selected days.
                 ' DayOfWeek.ToString gives the enum name, not a ResourcesLang text.
-                Giorni(n - 1) = (DataIni.AddDays(n - 0)).DayOfWeek.ToString("g")
+                Giorni(n - 1) = DataIni.AddDays(n).DayOfWeek.ToString("g")
             Next
         Else
             NumGiorni = 1
             Array.Resize(Giorni, NumGiorni)
             For n = 1 To NumGiorni
-                Giorni(n - 1) = (DataFin).ToString("dd / MM / yyyy")
+                Giorni(n - 1) = DataFin.ToString("dd / MM / yyyy")
             Next
         End If
 
@@ -344,19 +344,19 @@ Public Class frmStatisticheApprov
             ' The Y arrays are read at n and n+1, so each Y_Fascia array needs at least
             ' NumGiorni+1 entries. Points(n) is the point just added only because every series was
             ' cleared at the top of this method.
-            GraficoEnergia_A.Series(1).Points.AddXY(Convert.ToDouble(PtX.ToString), Convert.ToDouble(PtY.ToString))
+            GraficoEnergia_A.Series(1).Points.AddXY(PtX, PtY)
             GraficoEnergia_A.Series(1).Points(n).AxisLabel = Giorni(n)
 
             Call CalcolaPuntiGrafico(X_Fascia_2(n), Y_Fascia_2(n), Y_Fascia_2(n + 1))
-            GraficoEnergia_A.Series(0).Points.AddXY(Convert.ToDouble(PtX.ToString), Convert.ToDouble(PtY.ToString))
+            GraficoEnergia_A.Series(0).Points.AddXY(PtX, PtY)
             GraficoEnergia_A.Series(0).Points(n).AxisLabel = Giorni(n)
 
             Call CalcolaPuntiGrafico(X_Fascia_3(n), Y_Fascia_3(n), Y_Fascia_3(n + 1))
-            GraficoEnergia_B.Series(1).Points.AddXY(Convert.ToDouble(PtX.ToString), Convert.ToDouble(PtY.ToString))
+            GraficoEnergia_B.Series(1).Points.AddXY(PtX, PtY)
             GraficoEnergia_B.Series(1).Points(n).AxisLabel = Giorni(n)
 
             Call CalcolaPuntiGrafico(X_Fascia_4(n), Y_Fascia_4(n), Y_Fascia_4(n + 1))
-            GraficoEnergia_B.Series(0).Points.AddXY(Convert.ToDouble(PtX.ToString), Convert.ToDouble(PtY.ToString))
+            GraficoEnergia_B.Series(0).Points.AddXY(PtX, PtY)
             GraficoEnergia_B.Series(0).Points(n).AxisLabel = Giorni(n)
 
         Next

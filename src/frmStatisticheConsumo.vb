@@ -324,8 +324,7 @@ Public Class frmStatisticheConsumo
                 YVal = Totale_Double
             End If
 
-            GraficoConsumo.Series(0).Points.AddXY(Convert.ToDouble(XVal.ToString), _
-                                                  Convert.ToDouble(YVal.ToString))
+            GraficoConsumo.Series(0).Points.AddXY(XVal, YVal)
 
             ' Inserisce le Label nel Grafico
             GraficoConsumo.Series(0).Points(i).AxisLabel = AxisLabel(i)
