@@ -90,31 +90,31 @@ Module Funzioni_Programma
         Select Case My.Settings.Tema
             Case TEMI.BLUE
                 MDIMain.VALNOTRA_Manager.GlobalPaletteMode = ComponentFactory.Krypton.Toolkit.PaletteModeManager.Office2010Blue
-                UpdateCollapsedSizing(True, False, False, False, False, False, False, False, TEMI.BLUE)
+                SalvaTemaScelto(True, False, False, False, False, False, False, False, TEMI.BLUE)
             Case TEMI.BLACK
                 MDIMain.VALNOTRA_Manager.GlobalPaletteMode = ComponentFactory.Krypton.Toolkit.PaletteModeManager.Office2010Black
-                UpdateCollapsedSizing(False, False, True, False, False, False, False, False, TEMI.BLACK)
+                SalvaTemaScelto(False, False, True, False, False, False, False, False, TEMI.BLACK)
             Case TEMI.SPARKLEORANGE
                 MDIMain.VALNOTRA_Manager.GlobalPaletteMode = ComponentFactory.Krypton.Toolkit.PaletteModeManager.SparkleOrange
-                UpdateCollapsedSizing(False, False, False, True, False, False, False, False, TEMI.SPARKLEORANGE)
+                SalvaTemaScelto(False, False, False, True, False, False, False, False, TEMI.SPARKLEORANGE)
             Case TEMI.SPARKLEPURPLE
                 MDIMain.VALNOTRA_Manager.GlobalPaletteMode = ComponentFactory.Krypton.Toolkit.PaletteModeManager.SparklePurple
-                UpdateCollapsedSizing(False, False, False, False, True, False, False, False, TEMI.SPARKLEPURPLE)
+                SalvaTemaScelto(False, False, False, False, True, False, False, False, TEMI.SPARKLEPURPLE)
             Case TEMI.SPARKLEBLUE
                 MDIMain.VALNOTRA_Manager.GlobalPaletteMode = ComponentFactory.Krypton.Toolkit.PaletteModeManager.SparkleBlue
-                UpdateCollapsedSizing(False, False, False, False, False, True, False, False, TEMI.SPARKLEBLUE)
+                SalvaTemaScelto(False, False, False, False, False, True, False, False, TEMI.SPARKLEBLUE)
             Case TEMI.SYSTEM
                 MDIMain.VALNOTRA_Manager.GlobalPaletteMode = ComponentFactory.Krypton.Toolkit.PaletteModeManager.ProfessionalSystem
-                UpdateCollapsedSizing(False, False, False, False, False, False, True, False, TEMI.SYSTEM)
+                SalvaTemaScelto(False, False, False, False, False, False, True, False, TEMI.SYSTEM)
             Case TEMI.PROFESSIONAL
                 MDIMain.VALNOTRA_Manager.GlobalPaletteMode = ComponentFactory.Krypton.Toolkit.PaletteModeManager.ProfessionalOffice2003
-                UpdateCollapsedSizing(False, False, False, False, False, False, False, True, TEMI.PROFESSIONAL)
+                SalvaTemaScelto(False, False, False, False, False, False, False, True, TEMI.PROFESSIONAL)
             Case Else
                 MDIMain.VALNOTRA_Manager.GlobalPaletteMode = ComponentFactory.Krypton.Toolkit.PaletteModeManager.Office2010Silver
-                UpdateCollapsedSizing(False, True, False, False, False, False, False, False, TEMI.SILVER)
+                SalvaTemaScelto(False, True, False, False, False, False, False, False, TEMI.SILVER)
         End Select
     End Sub
-    Public Sub UpdateCollapsedSizing(ByVal FlgOffice2010Blue As Boolean, ByVal FlgOffice2010Silver As Boolean, ByVal FlgOffice2010Black As Boolean, ByVal FlgpSarkleOrange As Boolean, ByVal FlgpSarklePurple As Boolean, ByVal FlgpSarkleBlue As Boolean, ByVal FlgProfessionalSystem As Boolean, ByVal FlgCustom As Boolean, ByVal IdTema As Integer)
+    Public Sub SalvaTemaScelto(ByVal FlgOffice2010Blue As Boolean, ByVal FlgOffice2010Silver As Boolean, ByVal FlgOffice2010Black As Boolean, ByVal FlgSparkleOrange As Boolean, ByVal FlgSparklePurple As Boolean, ByVal FlgSparkleBlue As Boolean, ByVal FlgProfessionalSystem As Boolean, ByVal FlgCustom As Boolean, ByVal IdTema As Integer)
         With frmOpzioni
             If .cmbTemaProgramma.Items.Count > 6 Then
                 If FlgOffice2010Blue Then
@@ -126,13 +126,13 @@ Module Funzioni_Programma
                 ElseIf FlgOffice2010Black Then
                     .cmbTemaProgramma.SelectedIndex = 2
                     .lblTemaScelto.Values.Image = My.Resources.Tema_Black
-                ElseIf FlgpSarkleOrange Then
+                ElseIf FlgSparkleOrange Then
                     .cmbTemaProgramma.SelectedIndex = 3
                     .lblTemaScelto.Values.Image = My.Resources.Tema_DarkOrange
-                ElseIf FlgpSarklePurple Then
+                ElseIf FlgSparklePurple Then
                     .cmbTemaProgramma.SelectedIndex = 4
                     .lblTemaScelto.Values.Image = My.Resources.Tema_DarkPurple
-                ElseIf FlgpSarkleBlue Then
+                ElseIf FlgSparkleBlue Then
                     .cmbTemaProgramma.SelectedIndex = 5
                     .lblTemaScelto.Values.Image = My.Resources.Tema_DarkBlue
                 ElseIf FlgProfessionalSystem Then
@@ -1223,18 +1223,18 @@ Module Funzioni_Programma
             Dim ReadData As String = ReadAddress(DATA_METER_D_ADDR.ToString, "ALL")
             TrovaIdContatore(Nodo)
             Dim Posizione As String
-            For idUtenza As Integer = 0 To 3 'Fino a 4 Utenze
-                Posizione = If(ReadData = "Read Error", ReadData, ReadData.Substring(12 + (16 * idUtenza), 4) & ReadData.Substring(8 + (16 * idUtenza), 4) & ReadData.Substring(4 + (16 * idUtenza), 4) & ReadData.Substring(0 + (16 * idUtenza), 4))
+            For idFascia As Integer = 0 To 3 'Fino a 4 Fasce
+                Posizione = If(ReadData = "Read Error", ReadData, ReadData.Substring(12 + (16 * idFascia), 4) & ReadData.Substring(8 + (16 * idFascia), 4) & ReadData.Substring(4 + (16 * idFascia), 4) & ReadData.Substring(0 + (16 * idFascia), 4))
                 If (AnalizzaRisposta(Posizione) = False) Then
                     MessageBox.Show(ResourcesLang(69) & " [D]", ResourcesLang(211) & " : " & ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
                     FlgOK = False
                     Exit For
                 Else
-                    If idUtenza = 0 Then
+                    If idFascia = 0 Then
                         My.Settings.Costo_Fascia_1 = Math.Round(Val_Float, 2)
-                    ElseIf idUtenza = 1 Then
+                    ElseIf idFascia = 1 Then
                         My.Settings.Costo_Fascia_2 = Math.Round(Val_Float, 2)
-                    ElseIf idUtenza = 2 Then
+                    ElseIf idFascia = 2 Then
                         My.Settings.Costo_Fascia_3 = Math.Round(Val_Float, 2)
                     Else
                         My.Settings.Costo_Fascia_4 = Math.Round(Val_Float, 2)
@@ -1259,10 +1259,10 @@ Module Funzioni_Programma
             End If
         End If
         If FlgOK Then
-            For idUtenza As Integer = 0 To 3
+            For idFascia As Integer = 0 To 3
                 Threading.Thread.Sleep(ATTESA)
                 Dim StringaCostiHex As String = "0000000000000000"
-                Select Case idUtenza
+                Select Case idFascia
                     Case 0
                         StringaCostiHex = Double_To_FloatingPoint(My.Settings.Costo_Fascia_1)
                     Case 1
@@ -1272,7 +1272,7 @@ Module Funzioni_Programma
                     Case 3
                         StringaCostiHex = Double_To_FloatingPoint(My.Settings.Costo_Fascia_4)
                 End Select
-                If WriteAddress((DATA_METER_W_ADDR + (idUtenza * 4)).ToString, "DOUBLE_WIDE", Convert.ToInt64(StringaCostiHex, 16)) = "Write Error" Then
+                If WriteAddress((DATA_METER_W_ADDR + (idFascia * 4)).ToString, "DOUBLE_WIDE", Convert.ToInt64(StringaCostiHex, 16)) = "Write Error" Then
                     MessageBox.Show(ResourcesLang(69) & " [G]", ResourcesLang(234) & " : " & ResourcesLang(4), MessageBoxButtons.OK, MessageBoxIcon.Error)
                     FlgOK = False
                     Exit For

@@ -301,7 +301,7 @@ Public Class frmConfigModem
     ''' Loads the stored values into the controls, then applies the rules for the authentication
     ''' checkboxes.
     ''' </summary>
-    Private Sub frmInfoProgetto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmConfigModem_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Icon = My.Resources.VALNOTRA
 

@@ -76,7 +76,7 @@ Public Class frmContatto
         Me.Close()
     End Sub
 
-    Private Sub frmInfoManutenzione_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmContatto_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
         Me.Icon = My.Resources.VALNOTRA
 

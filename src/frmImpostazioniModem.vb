@@ -5,7 +5,7 @@ Public Class frmImpostazioniModem
         Close()
     End Sub
 
-    Private Sub frmImpostazioniRete_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmImpostazioniModem_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' These keys reach the form first because KeyPreview is set in the designer.
         Select Case e.KeyCode
             Case Keys.F1
@@ -15,13 +15,13 @@ Public Class frmImpostazioniModem
         End Select
     End Sub
 
-    Private Sub frmImpostazioniRete_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmImpostazioniModem_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Icon = My.Resources.VALNOTRA
 
-        AggiornaTestiImpostazioniRete()
+        AggiornaTestiImpostazioniModem()
     End Sub
 
-    Private Sub AggiornaTestiImpostazioniRete()
+    Private Sub AggiornaTestiImpostazioniModem()
         Text = ResourcesLang(12)
         lblTitolo.Text = ResourcesLang(12)
         btnDownloadScript.Text = ResourcesLang(53) & " [ F1 ]"
@@ -31,7 +31,7 @@ Public Class frmImpostazioniModem
 		Dim OpenFile As New OpenFileDialog
 		Dim DimFile As Integer
 		Dim Comando As String = String.Empty
-		Dim Q As Boolean
+		Dim CopiaFileOK As Boolean
 		Dim fileReader As System.IO.FileStream = Nothing
 		Dim myInfo As System.IO.FileInfo
 		Dim BytesToSend() As Byte
@@ -53,8 +53,8 @@ Public Class frmImpostazioniModem
 					' reports.
 					DimFile = CInt(myInfo.Length)
 
-					Q = WaitModemStartReg()
-					If Q = False Then
+					CopiaFileOK = WaitModemStartReg()
+					If CopiaFileOK = False Then
 						CloseAndMessage(ResourcesLang(57), ResourcesLang(4), MessageBoxIcon.Exclamation)
 						Exit Sub
 					End If
@@ -67,9 +67,9 @@ Public Class frmImpostazioniModem
 					' Only the part after the last folder separator is sent as the script name, followed
 					' by the byte size and a closing CR.
 					Comando = "AT#WSCRIPT=" & Chr(34) & OpenFile.FileName.Substring(index + 1) & Chr(34) & "," & DimFile.ToString & Chr(13)
-					Q = AttesaRispostaModem(Comando, ">>>", ResourcesLang(71), 20)
+					CopiaFileOK = AttesaRispostaModem(Comando, ">>>", ResourcesLang(71), 20)
 
-					If Q = True Then
+					If CopiaFileOK = True Then
 						frmWait.lblInfo.Text = ResourcesLang(58)
 						frmWait.Refresh()
 						System.Threading.Thread.Sleep(500)
@@ -96,17 +96,17 @@ Public Class frmImpostazioniModem
 						fileReader.Close()
 						' An empty command sends nothing and only waits for the modem's OK after
 						' the last byte.
-						Q = AttesaRispostaModem(String.Empty, "OK", ResourcesLang(64), 10)
+						CopiaFileOK = AttesaRispostaModem(String.Empty, "OK", ResourcesLang(64), 10)
 
-						If Q = True Then
+						If CopiaFileOK = True Then
 							System.Threading.Thread.Sleep(1000)
 							ComRS232.DiscardInBuffer()
 							' The same file name is used, so the script just uploaded is the one
 							' set to run.
 							Comando = "AT#ESCRIPT=" & Chr(34) & OpenFile.FileName.Substring(index + 1) & Chr(34) & Chr(13)
-							Q = AttesaRispostaModem(Comando, "OK", ResourcesLang(65), 10)
+							CopiaFileOK = AttesaRispostaModem(Comando, "OK", ResourcesLang(65), 10)
 
-							If Q = True Then
+							If CopiaFileOK = True Then
 								CloseAndMessage(ResourcesLang(67), ResourcesLang(53), MessageBoxIcon.Information)
 							Else
 								CloseAndMessage(ResourcesLang(69), ResourcesLang(53), MessageBoxIcon.Exclamation)

@@ -37,10 +37,10 @@ Public Class frmInfoImpianto
     Private Sub btnAnnulla_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnnulla.Click
         Me.Close()
     End Sub
-    Private Sub frmInfoProgetto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmInfoImpianto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.Icon = My.Resources.VALNOTRA
 
-        AggiornaTestiInfoProgetto()
+        AggiornaTestiInfoImpianto()
 
         txtImpianto.Text = InfoImpianto
 
@@ -57,7 +57,7 @@ Public Class frmInfoImpianto
         txtNote.Text = InfoNote
     End Sub
 
-    Private Sub AggiornaTestiInfoProgetto()
+    Private Sub AggiornaTestiInfoImpianto()
 
         Me.Text = ResourcesLang(9)
         lblTitolo.Text = ResourcesLang(9)

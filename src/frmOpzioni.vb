@@ -230,28 +230,28 @@ Public Class frmOpzioni
                 MDIMain.VALNOTRA_Manager.GlobalPaletteMode = ComponentFactory.Krypton.Toolkit.PaletteModeManager.Office2010Blue
                 ' Each call passes a single True at the position of the index, and the index
                 ' itself as the last argument.
-                Call UpdateCollapsedSizing(True, False, False, False, False, False, False, False, 0)
+                Call SalvaTemaScelto(True, False, False, False, False, False, False, False, 0)
             Case 1
                 MDIMain.VALNOTRA_Manager.GlobalPaletteMode = ComponentFactory.Krypton.Toolkit.PaletteModeManager.Office2010Silver
-                Call UpdateCollapsedSizing(False, True, False, False, False, False, False, False, 1)
+                Call SalvaTemaScelto(False, True, False, False, False, False, False, False, 1)
             Case 2
                 MDIMain.VALNOTRA_Manager.GlobalPaletteMode = ComponentFactory.Krypton.Toolkit.PaletteModeManager.Office2010Black
-                Call UpdateCollapsedSizing(False, False, True, False, False, False, False, False, 2)
+                Call SalvaTemaScelto(False, False, True, False, False, False, False, False, 2)
             Case 3
                 MDIMain.VALNOTRA_Manager.GlobalPaletteMode = ComponentFactory.Krypton.Toolkit.PaletteModeManager.Office2013White
-                Call UpdateCollapsedSizing(False, False, False, True, False, False, False, False, 3)
+                Call SalvaTemaScelto(False, False, False, True, False, False, False, False, 3)
             Case 4
                 MDIMain.VALNOTRA_Manager.GlobalPaletteMode = ComponentFactory.Krypton.Toolkit.PaletteModeManager.SparkleBlue
-                Call UpdateCollapsedSizing(False, False, False, False, True, False, False, False, 4)
+                Call SalvaTemaScelto(False, False, False, False, True, False, False, False, 4)
             Case 5
                 MDIMain.VALNOTRA_Manager.GlobalPaletteMode = ComponentFactory.Krypton.Toolkit.PaletteModeManager.Office2013
-                Call UpdateCollapsedSizing(False, False, False, False, False, True, False, False, 5)
+                Call SalvaTemaScelto(False, False, False, False, False, True, False, False, 5)
             Case 6
                 MDIMain.VALNOTRA_Manager.GlobalPaletteMode = ComponentFactory.Krypton.Toolkit.PaletteModeManager.ProfessionalSystem
-                Call UpdateCollapsedSizing(False, False, False, False, False, False, True, False, 6)
+                Call SalvaTemaScelto(False, False, False, False, False, False, True, False, 6)
             Case Else
                 MDIMain.VALNOTRA_Manager.GlobalPaletteMode = ComponentFactory.Krypton.Toolkit.PaletteModeManager.ProfessionalOffice2003
-                Call UpdateCollapsedSizing(False, False, False, False, False, False, False, True, 7)
+                Call SalvaTemaScelto(False, False, False, False, False, False, False, True, 7)
         End Select
         My.Settings.LinguaPC = cmbLinguaPC.SelectedIndex
         My.Settings.Ser_Rem = rbSeriale.Checked

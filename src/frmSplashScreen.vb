@@ -5,7 +5,7 @@ Public NotInheritable Class frmSplashScreen
     ''' Handles Shown rather than Activated, so the whole startup sequence runs once, when the
     ''' splash is first displayed, and blocks the UI thread until it ends.
     ''' </summary>
-    Private Sub frmSplashScreen_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub frmSplashScreen_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
         Me.Icon = My.Resources.VALNOTRA
         ' Forces the splash to paint before the long synchronous work below; otherwise it may
         ' appear blank.
