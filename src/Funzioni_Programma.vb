@@ -792,11 +792,10 @@ Module Funzioni_Programma
         Next
     End Sub
     Private Function CreateRowFTP(ByVal c As Integer, ByVal u As Integer, ByVal Max_Day_FTP As Integer) As String
-        Dim FlgReadData As Boolean
         Dim RowFTP As String = "Day;"
         Dim idRow As Integer
         frmWait.lblInfo.Text = ResourcesLang(112) & " : " & Id_Utenza.ToString
-        FlgReadData = CalcolaConsumiFasce()
+        CalcolaConsumiFasce()
         For idNomForni As Integer = 0 To 3
             RowFTP &= ResourcesLang(147) & " " & (idNomForni + 1).ToString & If(idNomForni < 3, ";", vbCrLf)
         Next
@@ -1036,15 +1035,15 @@ Module Funzioni_Programma
             LineeFileUtenza = IO.File.ReadAllLines(NomeFileUtenza)
             Dim MonthSave As Integer = -1
             Dim IdFascia As Integer = 0
-            Dim dummy As Boolean
+            Dim NelPeriodo As Boolean
             For Riga As Integer = 0 To LineeFileUtenza.Count - 1
                 Valori = LineeFileUtenza(Riga).Split(";")
                 If Valori.Count = 5 OrElse Valori.Count = 6 Then
-                    dummy = False
+                    NelPeriodo = False
                     ' The day is written "dd / MM / yyyy" and read so whatever the culture.
                     Dim Giorno As Date = Date.ParseExact(Valori(0), "dd / MM / yyyy", Globalization.CultureInfo.InvariantCulture)
-                    If Giorno >= DataIni AndAlso Giorno <= DataFin Then dummy = True
-                    If dummy Then
+                    If Giorno >= DataIni AndAlso Giorno <= DataFin Then NelPeriodo = True
+                    If NelPeriodo Then
                         If Id_Periodo_Sel <> PERIODO_SEL.ANNUALE Then
                             'Memorizzo il giorno per le proiezioni in linea con il periodo estratto dal file
                             Dim MonthNew As Integer = Valori(0).Substring(0, 2)
@@ -1075,10 +1074,10 @@ Module Funzioni_Programma
                             If Id_Periodo_Sel <> PERIODO_SEL.ANNUALE Then
                                 Parziale_Fascia(IdFornit) = FloatingPoint_To_Double(Valori(IdFornit + 1))
                             Else
-                                Dim F_Single As Double
-                                F_Single = FloatingPoint_To_Double(Valori(IdFornit + 1))
-                                If F_Single < Min_Annuale(IdFornit) Then Min_Annuale(IdFornit) = F_Single
-                                If F_Single > Max_Annuale(IdFornit) Then Max_Annuale(IdFornit) = F_Single
+                                Dim F_Double As Double
+                                F_Double = FloatingPoint_To_Double(Valori(IdFornit + 1))
+                                If F_Double < Min_Annuale(IdFornit) Then Min_Annuale(IdFornit) = F_Double
+                                If F_Double > Max_Annuale(IdFornit) Then Max_Annuale(IdFornit) = F_Double
                             End If
                         Next
                     End If

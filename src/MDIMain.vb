@@ -174,7 +174,6 @@ Public Class MDIMain
 
     Private Sub btnScarica_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScarica.Click
         If MessageBox.Show(ResourcesLang(102), ResourcesLang(100), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
-            Dim StreamReader As Stream = Nothing
             ' FileWriter is a shared field. It is cleared here so that Finally only closes a
             ' writer opened by this download.
             FileWriter = Nothing

@@ -195,19 +195,19 @@ Public Class frmStatisticheApprov
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub VisualizzaGrafici()
-        Dim BoolErrore As Boolean = False
+        Dim FlgCalcolo As Boolean = False
         If cmbAnno.Text <> String.Empty Then
             ' The month combo is checked even in yearly mode. It is hidden there but keeps the
             ' selection set at load.
             If cmbMese.Text <> String.Empty Then
                 Call VisualizzaPeriodo()
-                BoolErrore = CalcolaConsumiFasce()
-                Call DisegnaGrafico(BoolErrore)
+                FlgCalcolo = CalcolaConsumiFasce()
+                Call DisegnaGrafico(FlgCalcolo)
                 ' A True result from CalcolaConsumiFasce means the period can be shown, so the
                 ' charts appear and the notice hides. False does the opposite.
-                lblErrPeriodo.Visible = Not BoolErrore
-                GraficoEnergia_A.Visible = BoolErrore
-                GraficoEnergia_B.Visible = BoolErrore
+                lblErrPeriodo.Visible = Not FlgCalcolo
+                GraficoEnergia_A.Visible = FlgCalcolo
+                GraficoEnergia_B.Visible = FlgCalcolo
             End If
         End If
     End Sub
