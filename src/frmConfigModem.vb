@@ -180,8 +180,8 @@ Public Class frmConfigModem
                 'Devo passare il nome del file senza la path "Formato 8.3"
                 Dim sep As Integer = PathFileConfig.LastIndexOf("\")
                 ' With a 300 byte file this sends AT#WSCRIPT="ConfigModem.bin",300 followed by a
-                ' carriage return. Chr(34) is the quote and Chr(13) ends the command.
-                Dim cmd = "AT#WSCRIPT=" & Chr(34) & PathFileConfig.Substring(sep + 1) & Chr(34) & "," & TotaleByte.ToString & Chr(13)
+                ' carriage return. Chr(34) is the quote and vbCr ends the command.
+                Dim cmd = "AT#WSCRIPT=" & Chr(34) & PathFileConfig.Substring(sep + 1) & Chr(34) & "," & TotaleByte.ToString & vbCr
                 CopiaFileOK = AttesaRispostaModem(cmd, ">>>", ResourcesLang(71), 20)
 
                 'Attendo la risposta >> indica il prompt della modalita in cui inserire lo script
@@ -237,7 +237,7 @@ Public Class frmConfigModem
                         ' the start-up command.
                         ComRS232.DiscardInBuffer()
 
-                        cmd = "AT#STARTMODESCR=1,40" & Chr(13)
+                        cmd = "AT#STARTMODESCR=1,40" & vbCr
 
                         CopiaFileOK = AttesaRispostaModem(cmd, "OK", ResourcesLang(65), 10)
 

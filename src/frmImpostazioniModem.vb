@@ -66,7 +66,7 @@ Public Class frmImpostazioniModem
 					Dim index As Integer = OpenFile.FileName.LastIndexOf(IO.Path.DirectorySeparatorChar)
 					' Only the part after the last folder separator is sent as the script name, followed
 					' by the byte size and a closing CR.
-					Comando = "AT#WSCRIPT=" & Chr(34) & OpenFile.FileName.Substring(index + 1) & Chr(34) & "," & DimFile.ToString & Chr(13)
+					Comando = "AT#WSCRIPT=" & Chr(34) & OpenFile.FileName.Substring(index + 1) & Chr(34) & "," & DimFile.ToString & vbCr
 					CopiaFileOK = AttesaRispostaModem(Comando, ">>>", ResourcesLang(71), 20)
 
 					If CopiaFileOK = True Then
@@ -103,7 +103,7 @@ Public Class frmImpostazioniModem
 							ComRS232.DiscardInBuffer()
 							' The same file name is used, so the script just uploaded is the one
 							' set to run.
-							Comando = "AT#ESCRIPT=" & Chr(34) & OpenFile.FileName.Substring(index + 1) & Chr(34) & Chr(13)
+							Comando = "AT#ESCRIPT=" & Chr(34) & OpenFile.FileName.Substring(index + 1) & Chr(34) & vbCr
 							CopiaFileOK = AttesaRispostaModem(Comando, "OK", ResourcesLang(65), 10)
 
 							If CopiaFileOK = True Then

@@ -115,7 +115,7 @@ Public Class frmManutenzione
             ' with the three-digit padded index built in ControllaManutenzioni.
             i = CInt(codice_descrizione.Substring(codice_descrizione.Length - 3))
 
-            If MessageBox.Show(ResourcesLang(176) + " n." + i.ToString.PadLeft(3, "0"c) + Chr(13) + Chr(10) + ResourcesLang(177), ResourcesLang(100), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+            If MessageBox.Show(ResourcesLang(176) + " n." + i.ToString.PadLeft(3, "0"c) + vbCrLf + ResourcesLang(177), ResourcesLang(100), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 Try
                     Call InizializzaSerRem(String.Empty)
 
