@@ -11,13 +11,13 @@ Public Class frmOpzioni
         Call AggiornaTemaSelezionato()                                                                              ' Aggiorno il tema selezionato
         ' Values 0 to 3 follow the order in which AggiornaTestiOpzioni fills cmbLinguaPC from
         ' ResourcesLang(0) to ResourcesLang(3). Any other value falls to German.
-        If My.Settings.LinguaPC = IDLINGUA.ITALIANO Then                                                                            ' Lingua Italiano
+        If My.Settings.LinguaPC = IDLINGUA.ITALIANO Then                                                            ' Lingua Italiano
             cmbLinguaPC.SelectedIndex = 0                                                                           ' Imposto la lingua Italiano
             lblLinguaScelta.Values.Image = My.Resources.Italiano16
-        ElseIf My.Settings.LinguaPC = IDLINGUA.INGLESE Then                                                                        ' Lingua Inglese
+        ElseIf My.Settings.LinguaPC = IDLINGUA.INGLESE Then                                                         ' Lingua Inglese
             cmbLinguaPC.SelectedIndex = 1                                                                           ' Imposto la lingua Inglese
             lblLinguaScelta.Values.Image = My.Resources.Inglese16
-        ElseIf My.Settings.LinguaPC = IDLINGUA.POLACCO Then                                                                        ' Lingua Polacco
+        ElseIf My.Settings.LinguaPC = IDLINGUA.POLACCO Then                                                         ' Lingua Polacco
             cmbLinguaPC.SelectedIndex = 2                                                                           ' Imposto la lingua Polacco
             lblLinguaScelta.Values.Image = My.Resources.Polacco16
         Else                                                                                                        ' Lingua Tedesco
